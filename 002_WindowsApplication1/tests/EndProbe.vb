@@ -1,0 +1,12 @@
+''' <summary>
+''' Run as its own process by the End test: shows Form1 and clicks End. The End statement quits
+''' with exit code 0; reaching the last line means it did not.
+''' </summary>
+Module EndProbe
+    Sub Main()
+        Dim form As New Form1
+        form.Show()
+        form.ButtonEnd.PerformClick()
+        Environment.Exit(3)
+    End Sub
+End Module
