@@ -106,7 +106,7 @@ Partial Public Class Form_EADDAD
     Private MaxY11 As Double = 20
     Private IntervalY11 As Double = 2
     ' Objects
-    Private HV As New HuVECIII
+    Private HV As New HuVECII
     ' Maths variables
     Private CsvFileName As String = "CsvHuVEC.csv"
     Private names1 As String() = {"Vm", "TnChCa", "CaMCa", "bufferSRCa",

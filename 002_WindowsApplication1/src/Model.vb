@@ -2,7 +2,7 @@
 ''' Every routine reads and writes these shared fields. The call order in ModelCell therefore
 ''' decides which step's values each routine sees.
 ''' </summary>
-Module Model
+Partial Public Class HuVECII
 
     'Related to experimental conditions
     Public Const R As Double = 8.3143 ' gas constant in J mol-1 K-1
@@ -91,9 +91,11 @@ Module Model
 
     'Clamp settings
     Public isIVcurve As Boolean
-    Public fixCa As Boolean
+    Public fixCaconc As Boolean
     Public clampMode As String
-    Public Iapl_blk, Samplitude, SInterval, VtestInterval, Vhold, Vtest As Double
+    Public Iapl_blk, Samplitude, SInterval, Vhold, Vtest As Double
+    ' The step of the test voltage in an I-V run, in mV.
+    Public VtestInterval As Double = 10.0
     Public IsMClamp As Boolean
 
     'SR fluxes
@@ -293,6 +295,9 @@ Module Model
     'External modulators
     Public FrcNCX_jnc = 0
     Public sclI1I2 As Double = 1.0
+    Public scaleIKr As Double = 1.0
+    Public scale_IK1 As Double = 1.0
+    Public intactMit As Boolean = True
 
 #Region "CURRENT MODEL"
 
@@ -307,7 +312,7 @@ Module Model
     Private maxIPMCA As Double = 0.1615
     Public ampISERCA As Double = 45360.0
     Public Ptrans As Double = 9.098
-    Private PCaL As Double = 26.999
+    Public PCaL As Double = 26.999
     Public GIKr As Double = 0.01
     Dim ampINaK As Double = 26.785
     Public PRyR As Double = 2825.6000000000004
@@ -344,13 +349,13 @@ Module Model
     Public KdADP_cyt As Double = 0.347
 
     ''' <summary>
-    ''' Multipliers on selected derivatives and rates. Setting fixzero0 to 0 freezes Nai, Ki,
-    ''' the NCX I1 states, hw, hp and all metabolites, and zeroes two NCX rates. Setting fixzero
-    ''' to 0 freezes the late-mode I2 and Is states and zeroes their rates. All other states
-    ''' keep integrating.
+    ''' Multipliers on selected derivatives and rates. Setting fixzero_slowVariable to 0 freezes
+    ''' Nai, Ki, the NCX I1 states, hw, hp and all metabolites, and zeroes two NCX rates. Setting
+    ''' fixzero_INaLslowgate to 0 freezes the late-mode I2 and Is states and zeroes their rates.
+    ''' intactMit False holds the metabolites too. All other states keep integrating.
     ''' </summary>
-    Public fixzero As Double = 1.0
-    Public fixzero0 As Double = 1.0
+    Public fixzero_INaLslowgate As Double = 1.0
+    Public fixzero_slowVariable As Double = 1.0
     ''' <summary>
     ''' Array sizes are upper bounds, so Mery and dydt hold indices 0 to 199.
     ''' </summary>
@@ -598,6 +603,8 @@ Module Model
     ''' </summary>
     Public Sub ModelCell(ByVal sweepTime As Double, ByVal onset As Double, ByVal offset As Double, ByVal dt As Double)
 
+        ' Vclampsub reads the field, so it must hold the step this call integrates with.
+        Me.dt = dt
         cytConcentrations()
         IonHomeostasis()
         MembraneCurrent(Vm)
@@ -608,7 +615,7 @@ Module Model
         dIonConcdt()
         EnergyMetabolism()
         ' The integration step comes last, so every derivative is taken from the same state.
-        EulerMethod()
+        EulerIntegration(dt)
 
     End Sub
 
@@ -619,7 +626,7 @@ Module Model
     ''' others, so each scheme stays summed to 1: Yccc, ycc, C_TM, C_LSM, the NCX E1, the NaK M
     ''' and free TS. Free Ca is re-derived from the totals.
     ''' </summary>
-    Public Sub EulerMethod()
+    Public Sub EulerIntegration(ByVal dt As Double)
 
         ' Currents are already per unit capacitance; Cm appears only when they are converted
         ' to ion fluxes. dVmdt therefore needs no division by Cm.
@@ -635,10 +642,10 @@ Module Model
         Catot_iz = Catot_iz + dCatot_izdt * dt
         Catot_blk = Catot_blk + dCatot_blkdt * dt
 
-        Nai = Nai + dNaidt * dt * fixzero0
-        Ki = Ki + dKidt * dt * fixzero0
+        Nai = Nai + dNaidt * dt * fixzero_slowVariable
+        Ki = Ki + dKidt * dt * fixzero_slowVariable
 
-        If fixCa = "true" Then
+        If fixCaconc = "true" Then
             Cafree_jnc = 0.00004065
             Cafree_iz = 0.00004065
             Cafree_blk = 0.00004065
@@ -654,8 +661,8 @@ Module Model
 
         O_LSM = O_LSM + dO_LSMdt * dt
         I1_LSM = I1_LSM + dI1_LSMdt * dt
-        I2_LSM = I2_LSM + dI2_LSMdt * dt * fixzero
-        Is_LSM = Is_LSM + dIs_LSMdt * dt * fixzero
+        I2_LSM = I2_LSM + dI2_LSMdt * dt * fixzero_INaLslowgate
+        Is_LSM = Is_LSM + dIs_LSMdt * dt * fixzero_INaLslowgate
         'END OF INa **************************************************************************
 
         Yooo = Yooo + dYooodt * dt
@@ -689,11 +696,11 @@ Module Model
         Pbspm = Pbspm + dPbspmdt * dt
 
         E1NCX_iz = E1NCX_iz + dE1NCX_izdt * dt
-        I1NCX_iz = I1NCX_iz + dI1NCX_izdt * dt * fixzero0
+        I1NCX_iz = I1NCX_iz + dI1NCX_izdt * dt * fixzero_slowVariable
         I2NCX_iz = I2NCX_iz + dI2NCX_izdt * dt
 
         E1NCX_blk = E1NCX_blk + dE1NCX_blkdt * dt
-        I1NCX_blk = I1NCX_blk + dI1NCX_blkdt * dt * fixzero0
+        I1NCX_blk = I1NCX_blk + dI1NCX_blkdt * dt * fixzero_slowVariable
         I2NCX_blk = I2NCX_blk + dI2NCX_blkdt * dt
 
         P1_6_NaK = P1_6_NaK + dP1_6_NaKdt * dt
@@ -706,22 +713,23 @@ Module Model
         TSS = TSS + dTSSdt * dt
         TSW = TSW + dTSWdt * dt
 
-        hw = hw + dhwdt * dt * fixzero0
-        hp = hp + dhpdt * dt * fixzero0
+        hw = hw + dhwdt * dt * fixzero_slowVariable
+        hp = hp + dhpdt * dt * fixzero_slowVariable
 
-        ATPt_cyt = ATPt_cyt + dATPt_cytdt * dt * fixzero0
-        ADPt_cyt = ADPt_cyt + dADPt_cytdt * dt * fixzero0
-        Pi_cyt = Pi_cyt + dPi_cytdt * dt * fixzero0
-        PCr_cyt = PCr_cyt + dPCr_cytdt * dt * fixzero0
+        If Not intactMit Then Exit Sub
+        ATPt_cyt = ATPt_cyt + dATPt_cytdt * dt * fixzero_slowVariable
+        ADPt_cyt = ADPt_cyt + dADPt_cytdt * dt * fixzero_slowVariable
+        Pi_cyt = Pi_cyt + dPi_cytdt * dt * fixzero_slowVariable
+        PCr_cyt = PCr_cyt + dPCr_cytdt * dt * fixzero_slowVariable
 
-        ATPt_mit = ATPt_mit + dATPt_mitdt * dt * fixzero0
-        Pi_mit = Pi_mit + dPi_mitdt * dt * fixzero0
-        NADH_mit = NADH_mit + dNADH_mitdt * dt * fixzero0
-        H_mit = H_mit + dH_mitdt * dt * fixzero0
-        K_mit = K_mit + dK_mitdt * dt * fixzero0
-        UQr_mit = UQr_mit + dUQr_mitdt * dt * fixzero0
-        ctCrd_mit = ctCrd_mit + dctCrd_mitdt * dt * fixzero0
-        dpsi = dpsi + ddpsidt * dt * fixzero0
+        ATPt_mit = ATPt_mit + dATPt_mitdt * dt * fixzero_slowVariable
+        Pi_mit = Pi_mit + dPi_mitdt * dt * fixzero_slowVariable
+        NADH_mit = NADH_mit + dNADH_mitdt * dt * fixzero_slowVariable
+        H_mit = H_mit + dH_mitdt * dt * fixzero_slowVariable
+        K_mit = K_mit + dK_mitdt * dt * fixzero_slowVariable
+        UQr_mit = UQr_mit + dUQr_mitdt * dt * fixzero_slowVariable
+        ctCrd_mit = ctCrd_mit + dctCrd_mitdt * dt * fixzero_slowVariable
+        dpsi = dpsi + ddpsidt * dt * fixzero_slowVariable
 
     End Sub
 #End Region
@@ -1243,18 +1251,18 @@ Module Model
         '**************************************************
         'INa LSM
         '************************************************** 
-        kI1I2 = 0.00534 * sclI1I2 * fixzero
+        kI1I2 = 0.00534 * sclI1I2 * fixzero_INaLslowgate
 
-        ' kI1I2 above is scaled by sclI1I2 and fixzero. The late mode reuses the
+        ' kI1I2 above is scaled by sclI1I2 and fixzero_INaLslowgate. The late mode reuses the
         ' transient-mode rates, except for the constant I1-to-O rate.
         kOI1_LSM = kOI2_TM
         kI1O_LSM = 0.01
         kI1C_LSM = kI2C_TM
         kC2I1_LSM = kC2I2_TM
-        kC2I2_LSM = kC2I2_TM * fixzero
-        kI2C_LSM = kI2C_TM * fixzero
-        kIsb_LSM = 1.0 / (300000.0 * Math.Exp(v / 10.0) + 50000 * Math.Exp(v / 16.0)) * fixzero
-        kIsf_LSM = 1.0 / (0.016 * Math.Exp(-v / 9.9) + 8.0 * Math.Exp(-v / 45.0)) * fixzero
+        kC2I2_LSM = kC2I2_TM * fixzero_INaLslowgate
+        kI2C_LSM = kI2C_TM * fixzero_INaLslowgate
+        kIsb_LSM = 1.0 / (300000.0 * Math.Exp(v / 10.0) + 50000 * Math.Exp(v / 16.0)) * fixzero_INaLslowgate
+        kIsf_LSM = 1.0 / (0.016 * Math.Exp(-v / 9.9) + 8.0 * Math.Exp(-v / 45.0)) * fixzero_INaLslowgate
 
         C_LSM = 1.0 - Is_LSM - O_LSM - I1_LSM - I2_LSM
 
@@ -1417,7 +1425,7 @@ Module Model
         Dim exp_v2 As Double = Math.Exp(-Vm / RTF2)
 
         ' This guard assigns the module Vm, so the nudged value persists into
-        ' MembranePotential and EulerMethod.
+        ' MembranePotential and EulerIntegration.
         If Vm > -0.00001 And Vm < 0.00001 Then Vm = 0.00001
 
         '   NanoDomain Ca Calculations
@@ -1427,8 +1435,8 @@ Module Model
         Ca_nd00 = Cafree_jnc
 
         ' In a single-line If every statement after Then belongs to it, so both assignments
-        ' depend on fixCa. Ca_ndL0 is left as computed.
-        If fixCa = "true" Then Ca_ndLR = Ca_nd00 : Ca_nd0R = Ca_nd00
+        ' depend on fixCaconc. Ca_ndL0 is left as computed.
+        If fixCaconc = "true" Then Ca_ndLR = Ca_nd00 : Ca_nd0R = Ca_nd00
 
     End Sub
 
@@ -1625,7 +1633,7 @@ Module Model
         Carry(12) = y2_IKr
         Carry(13) = y3_IKr
 
-        IKr_K_cyt = GIKr * (v - EK) * pO_IKr * 1
+        IKr_K_cyt = GIKr * (v - EK) * pO_IKr * scaleIKr
 
         dy1_IKrdt = a1 * (1 - y1_IKr) - b1 * y1_IKr
         dy2_IKrdt = a2 * (1 - y2_IKr) - b2 * y2_IKr
@@ -1774,7 +1782,7 @@ Module Model
 
         ' Constant, about 0.979.
         fK_IK1 = 1.0 / (1.0 + Math.Exp(-3.833333333333333))
-        IK1_K_cyt = GK1 * (v - EK) * fK_IK1 * pO_IK1
+        IK1_K_cyt = GK1 * (v - EK) * fK_IK1 * pO_IK1 * scale_IK1
 
     End Sub
 #End Region
@@ -1835,8 +1843,8 @@ Module Model
         eta_3 = 1.0 / (1.0 + Math.Pow(KmNai_NCX / Nai, nHNa_NCX) * (1.0 + Cai / KmCai_NCX))
         np = 1.0 / (1.0 + KmCai_NCX / Cai * (1.0 + Math.Pow(Nai / KmNai_NCX, nHNa_NCX)))
         Ca_phi = Cai / (Cai + Kmact_NCX)
-        Ca_phiIT = eta_3 * (Ca_phi * a1on_NCX + (1.0 - Ca_phi) * a1off_NCX) * fixzero0
-        B2 = (Ca_phi * b1on_NCX + (1.0 - Ca_phi) * b1off_NCX) * fixzero0
+        Ca_phiIT = eta_3 * (Ca_phi * a1on_NCX + (1.0 - Ca_phi) * a1off_NCX) * fixzero_slowVariable
+        B2 = (Ca_phi * b1on_NCX + (1.0 - Ca_phi) * b1off_NCX) * fixzero_slowVariable
         B1 = Ca_phi * a2on_NCX + (1.0 - Ca_phi) * a2off_NCX
         A2 = Ca_phi * b2on_NCX + (1.0 - Ca_phi) * b2off_NCX
         A1 = exp_vF_1m * eta_1 + k4_NCX * eta_2
@@ -2297,8 +2305,8 @@ Module Model
         eta_3 = 1.0 / (1.0 + Math.Pow(KmNai_NCX / Nai, nHNa_NCX) * (1.0 + Cai / KmCai_NCX))
         np = 1.0 / (1.0 + KmCai_NCX / Cai * (1.0 + Math.Pow(Nai / KmNai_NCX, nHNa_NCX)))
         Ca_phi = Cai / (Cai + Kmact_NCX)
-        Ca_phiIT = eta_3 * (Ca_phi * a1on_NCX + (1.0 - Ca_phi) * a1off_NCX) * fixzero0
-        B2 = (Ca_phi * b1on_NCX + (1.0 - Ca_phi) * b1off_NCX) * fixzero0
+        Ca_phiIT = eta_3 * (Ca_phi * a1on_NCX + (1.0 - Ca_phi) * a1off_NCX) * fixzero_slowVariable
+        B2 = (Ca_phi * b1on_NCX + (1.0 - Ca_phi) * b1off_NCX) * fixzero_slowVariable
         B1 = Ca_phi * a2on_NCX + (1.0 - Ca_phi) * a2off_NCX
         A2 = Ca_phi * b2on_NCX + (1.0 - Ca_phi) * b2off_NCX
         A1 = exp_vF_1m * eta_1 + k4_NCX * eta_2
@@ -2354,4 +2362,4 @@ Module Model
 
 #End Region
 
-End Module
+End Class

@@ -1,0 +1,58 @@
+''' <summary>
+''' Each experiment form run the way a user runs it: Start with the form's own inputs.
+''' </summary>
+Public Class ExperimentFormTests
+
+    <Fact>
+    Public Sub APClampReplaysTheFreeActionPotentialAsTheClampCommand()
+        Using form = Shown(Of Form_APClamp)()
+            form.ButtonStart.PerformClick()
+            Dim command = CType(Field(form, "originalDataV"), Double())
+            Dim cell = CType(Field(form, "HV"), HuVECII)
+            Assert.InRange(command.Max(), 20, 60)
+            Assert.Equal(command(CLng(Field(form, "lastNum"))), cell.Vm, 1)
+            Assert.NotEqual(0, Pixels(form, "graphIm2", Color.Chocolate))
+            Assert.True(form.ButtonStart.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EADDADRunsTheSweepWithItsOptions()
+        Using form = Shown(Of Form_EADDAD)()
+            form.txtDuration.Text = "200"
+            form.ButtonStart.PerformClick()
+            ' "freeze Energy metabolism" is checked, so ATP stays at rest.
+            Assert.Equal("6.677", form.txtATPi.Text)
+            Assert.InRange(CDbl(form.txtINaLavl.Text), 0.01, 0.99)
+            Assert.NotEqual(0, Pixels(form, "graphVm1", Color.Black))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ICaLkineticsDrawsTheGatingCurves()
+        Using form = Shown(Of Form_ICaLkinetics)()
+            form.ButtonStart.PerformClick()
+            Assert.NotEqual(0, Pixels(form, "graphVmRate2", Color.Gray))
+            Assert.NotEqual(0, Pixels(form, "graphLCCCaRate6", Color.Red))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScaleI1I2ShowsIsLSMAndAPD()
+        Using form = Shown(Of Form_scaleI1I2)()
+            form.ButtonStart.PerformClick()
+            Assert.InRange(CDbl(form.txtIs_LSM.Text), 0.01, 0.99)
+            Assert.InRange(CDbl(form.txtCai.Text), 150, 500)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HinchdynamicsDrawsTheStateScheme()
+        Using form = Shown(Of Hinchdynamics)()
+            form.ButtonStart.PerformClick()
+            ' The bars of the scheme are coloured from red to blue by each state's probability.
+            Assert.NotEqual(0, Pixels(form, "graphScheme", Function(pixel) pixel.G = 0 AndAlso pixel.R + pixel.B = 255 AndAlso pixel.R > 0))
+            Assert.NotEqual(0, Pixels(form, "graphVmS", Color.Black))
+        End Using
+    End Sub
+End Class
