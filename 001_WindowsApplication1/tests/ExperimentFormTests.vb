@@ -55,4 +55,34 @@ Public Class ExperimentFormTests
             Assert.NotEqual(0, Pixels(form, "graphVmS", Color.Black))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RyRtransientResumesTheSavedStateAndPlotsTheRelease()
+        InFreshFolder()
+        Dim names() As String = {"Nai"}
+        Dim saved As New HuVECII With {.Nai = 9.5}
+        CSVReadAndWrite.CreateNewCSV("CsvHuVEC.csv", saved, names)
+        CSVReadAndWrite.WriteCSV("CsvHuVEC.csv", 0, saved, 1, names)
+        Using form = Shown(Of Form_RyRtransient)()
+            form.ButtonStart.PerformClick()
+            Dim cell = CType(Field(form, "HV"), HuVECII)
+            Assert.InRange(cell.Nai, 9.4, 9.6)
+            Assert.InRange(cell.Vm, -20, 60)
+            Assert.NotEqual(0, Pixels(form, "graphpO3", Color.Red))
+            Assert.NotEqual(0, Pixels(form, "graphCand2", Color.Red))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VmClampIVStepsTheTestVoltageFromTheSettledState()
+        InFreshFolder()
+        Using form = Shown(Of Form_VmClampIV)()
+            form.ButtonStart.PerformClick()
+            ' From -50 mV by 10 mV while below 30 mV: -40 to 20.
+            Assert.Equal(7, form.numSweep)
+            Assert.Equal(2, IO.File.ReadAllLines("CsvHuVECVC.csv").Length)
+            Assert.NotEqual(0, Pixels(form, "graphTimeChange6", Color.Red))
+            Assert.True(form.ButtonStart.Visible)
+        End Using
+    End Sub
 End Class

@@ -27,6 +27,11 @@ Module FormProbe
         Return Pixels(form, graphName, Function(pixel) pixel.ToArgb() = colour.ToArgb())
     End Function
 
+    ''' <summary>Makes a new empty folder the working folder, where the forms keep their files.</summary>
+    Public Sub InFreshFolder()
+        Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+    End Sub
+
     Public Function Shown(Of T As {Form, New})() As T
         Dim form As New T
         form.Show()
