@@ -1,5 +1,5 @@
 ''' <summary>
-''' Every routine reads and writes these shared fields. The call order in ModelCell therefore
+''' Every routine reads and writes the fields of this cell. The call order in ModelCell therefore
 ''' decides which step's values each routine sees.
 ''' </summary>
 Partial Public Class HuVECII
