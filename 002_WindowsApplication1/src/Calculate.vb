@@ -32,6 +32,7 @@ Public Class Calculate
         Exit Sub
 ' These are the same slots FromYtoN reads. The unlisted ones keep their earlier contents.
 L0:
+        FileClose()
         mery(0) = -91.4842592257338#
         mery(2) = 0.107626260609003#
         mery(3) = 0.000215024520670193#

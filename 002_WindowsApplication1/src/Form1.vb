@@ -124,91 +124,94 @@ Public Class Form1
         ' DoEvents inside the loops would let a second Start click re-enter this handler, so the
         ' button is hidden until the run ends.
         ButtonStart.Visible = False
-        ReadForm()
-        ' This is forced on, so every Start overwrites xresult1.csv and closes it at the end.
-        IsRecord = True
-        If IsRecord = True Then
-            RecordTimeStart = 0.0
-            RecordDuration = MaxX1
-            RecordInterval = 1.0
-            RecordingCondition()
-        End If
-
-        ' Only the first run, or a run after the wrap, creates the graphs and Calculate and loads
-        ' the start values. Later clicks continue from the current model state.
-        If elapsedTime = 0.0 Then
-            DefineGraph()
-            c = New Calculate
-            graphTimeCourse6.DrawAxis(IntervalX6, IntervalY6, "", 12)
-            DrawAxes()
-            c.GetInitialValuesfromFile(FileName, Model.Nvar, Model.Mery)
-        End If
-        c.FromYtoN(Model.Mery)
-
-        numSweep = 0
-        ' Reset sets numSweep past RepeatN. The current beat still runs to SInterval, and the loop
-        ' then exits.
-        While numSweep < RepeatN
-            My.Application.DoEvents()
-            ' Peaks and minima are per beat and restart each sweep. minCa_ndLR starts at 100 so
-            ' any real value replaces it.
-            maxValue1 = 0
-            maxValue2 = 0
-            maxValue3 = 0
-            maxValue4 = 0
-            maxValue5 = 0
-            Model.Fbpeak = 0.0
-            Model.minCa_ndLR = 100
-            DrawAxes()
-            TtoPlot = 0.0
-            sweepTime = 0.0
-            While sweepTime < Model.SInterval
-                My.Application.DoEvents()
-
-                Model.ModelCell(sweepTime, Model.ItestOn, Model.ItestOff, Model.dt)
-                ' preV carries over between sweeps and Start clicks, so the first step of a beat
-                ' uses the last Vm of the previous beat.
-                slopeVmax = (Model.Vm - preV) / Model.dt
-                preV = Model.Vm
-                If slopeVmax > maxValue1 Then maxValue1 = slopeVmax
-                If Model.Cafree_blk > maxValue2 Then maxValue2 = Model.Cafree_blk
-                ' The last step after 100 ms with Vm strictly between -78.1 and -78 mV sets this,
-                ' so a later crossing overwrites an earlier one. For example, a crossing at 300 ms
-                ' gives 247. If no step lands in that 0.1 mV window, the value stays 0 for the
-                ' beat.
-                If sweepTime > 100 And Model.Vm < -78 And Model.Vm > -78.1 Then maxValue3 = sweepTime - 53
-                If Model.Cafree_iz > maxValue4 Then maxValue4 = Model.Cafree_iz
-                If Model.Cafree_jnc > maxValue5 Then maxValue5 = Model.Cafree_jnc
-                If Model.Ca_ndLR < Model.minCa_ndLR Then Model.minCa_ndLR = Model.Ca_ndLR
-
-                If chkPlot.Checked = True Then
-                    ' Only the first MaxX1 = 800 ms of each beat is plotted, because the x axis
-                    ' ends there.
-                    If sweepTime < MaxX1 Then
-                        PlotResultsA()
-                    End If
-                End If
-                sweepTime += Model.dt
-                elapsedTime += Model.dt
-            End While
-            WritetxtBox()
-            ' This must run before WriteOnFile so the file gets the end-of-beat values in
-            ' Model.Mery.
-            c.FromNtoY(Model.Mery)
-            If chkFwrite.Checked = True Then
-                c.WriteOnFile(FileName, Model.Nvar, Model.Mery)
+        Try
+            ReadForm()
+            ' This is forced on, so every Start overwrites xresult1.csv and closes it at the end.
+            IsRecord = True
+            If IsRecord = True Then
+                RecordTimeStart = 0.0
+                RecordDuration = MaxX1
+                RecordInterval = 1.0
+                RecordingCondition()
             End If
-            plotresultsB()
-            ' Wraps at MaxX6 * 1000 = 400000 ms so the time-course panel restarts at its left
-            ' edge. Because of this, the next Start click sees elapsedTime = 0 and rebuilds the
-            ' graphs and reloads the start values from FileName.
-            If elapsedTime > MaxX6 * 1000 Then elapsedTime = 0
-            numSweep += 1
-        End While
-        ButtonStart.Visible = True
-        If IsRecord = True Then
-            sw1.Close()
-        End If
+
+            ' Only the first run, or a run after the wrap, creates the graphs and Calculate and loads
+            ' the start values. Later clicks continue from the current model state.
+            If elapsedTime = 0.0 Then
+                DefineGraph()
+                c = New Calculate
+                graphTimeCourse6.DrawAxis(IntervalX6, IntervalY6, "", 12)
+                DrawAxes()
+                c.GetInitialValuesfromFile(FileName, Model.Nvar, Model.Mery)
+            End If
+            c.FromYtoN(Model.Mery)
+
+            numSweep = 0
+            ' Reset sets numSweep past RepeatN. The current beat still runs to SInterval, and the loop
+            ' then exits.
+            While numSweep < RepeatN
+                My.Application.DoEvents()
+                ' Peaks and minima are per beat and restart each sweep. minCa_ndLR starts at 100 so
+                ' any real value replaces it.
+                maxValue1 = 0
+                maxValue2 = 0
+                maxValue3 = 0
+                maxValue4 = 0
+                maxValue5 = 0
+                Model.Fbpeak = 0.0
+                Model.minCa_ndLR = 100
+                DrawAxes()
+                TtoPlot = 0.0
+                sweepTime = 0.0
+                While sweepTime < Model.SInterval
+                    My.Application.DoEvents()
+
+                    Model.ModelCell(sweepTime, Model.ItestOn, Model.ItestOff, Model.dt)
+                    ' preV carries over between sweeps and Start clicks, so the first step of a beat
+                    ' uses the last Vm of the previous beat.
+                    slopeVmax = (Model.Vm - preV) / Model.dt
+                    preV = Model.Vm
+                    If slopeVmax > maxValue1 Then maxValue1 = slopeVmax
+                    If Model.Cafree_blk > maxValue2 Then maxValue2 = Model.Cafree_blk
+                    ' The last step after 100 ms with Vm strictly between -78.1 and -78 mV sets this,
+                    ' so a later crossing overwrites an earlier one. For example, a crossing at 300 ms
+                    ' gives 247. If no step lands in that 0.1 mV window, the value stays 0 for the
+                    ' beat.
+                    If sweepTime > 100 And Model.Vm < -78 And Model.Vm > -78.1 Then maxValue3 = sweepTime - 53
+                    If Model.Cafree_iz > maxValue4 Then maxValue4 = Model.Cafree_iz
+                    If Model.Cafree_jnc > maxValue5 Then maxValue5 = Model.Cafree_jnc
+                    If Model.Ca_ndLR < Model.minCa_ndLR Then Model.minCa_ndLR = Model.Ca_ndLR
+
+                    If chkPlot.Checked = True Then
+                        ' Only the first MaxX1 = 800 ms of each beat is plotted, because the x axis
+                        ' ends there.
+                        If sweepTime < MaxX1 Then
+                            PlotResultsA()
+                        End If
+                    End If
+                    sweepTime += Model.dt
+                    elapsedTime += Model.dt
+                End While
+                WritetxtBox()
+                ' This must run before WriteOnFile so the file gets the end-of-beat values in
+                ' Model.Mery.
+                c.FromNtoY(Model.Mery)
+                If chkFwrite.Checked = True Then
+                    c.WriteOnFile(FileName, Model.Nvar, Model.Mery)
+                End If
+                plotresultsB()
+                ' Wraps at MaxX6 * 1000 = 400000 ms so the time-course panel restarts at its left
+                ' edge. Because of this, the next Start click sees elapsedTime = 0 and rebuilds the
+                ' graphs and reloads the start values from FileName.
+                If elapsedTime > MaxX6 * 1000 Then elapsedTime = 0
+                numSweep += 1
+            End While
+        Finally
+            ButtonStart.Visible = True
+            If IsRecord = True Then
+                sw1.Close()
+            End If
+        End Try
     End Sub
 
     Public Sub ReadForm()
@@ -438,6 +441,8 @@ Public Class Form1
     ''' Only the per-beat panels are cleared. The time-course panel pb6 keeps its points.
     ''' </summary>
     Private Sub cbErase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbErase.Click
+        ' Graphs exist only after the first Start.
+        If graphVm1 Is Nothing Then Exit Sub
         graphVm1.Clear()
         graphIm2.Clear()
         graphConc3.Clear()

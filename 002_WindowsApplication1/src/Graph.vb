@@ -22,6 +22,7 @@ Public Class Graph
         PBorigin = PB
         Dim g2 As Graphics = Graphics.FromHwnd(PB.Handle) 'bugged, does not fill the entire picture
         picImg = New Bitmap(PB.ClientRectangle.Width, PB.ClientRectangle.Height, g2) 'anti-bug fix
+        g2.Dispose()
 
         ' 1000 / 30 is about 33.3, stored as a 33 ms interval.
         flushTimer.Interval = 1000 / frameRate
@@ -108,6 +109,10 @@ Public Class Graph
         ix1 = GOriginX
         iy1 = GOriginY + UnitY * (maxY - minY)
         g.DrawString(gTitle, GAxisFont, FontBrush, ix1, iy1 - CInt(FontSize * 0.5))
+        OriginYPen.Dispose()
+        OriginXPen.Dispose()
+        GAxisFont.Dispose()
+        FontBrush.Dispose()
         flushTimer.Enabled = True
     End Sub
     Public Sub PlotLine(ByVal valueXL As Double, ByVal valueYL As Double, ByVal valueXR As Double, ByVal valueYR As Double, ByVal color As Pen)
@@ -165,11 +170,11 @@ Public Class Graph
         Dim iyLine2 As Integer
 
         ixLine1 = GOriginX + UnitX * (valueX - minX)
-        iyLine1 = GOriginY + UnitY * (maxY - minY)
+        iyLine1 = GOriginY + UnitY * (maxY1 - minY)
         ixLine2 = GOriginX + UnitX * (valueX - minX)
-        iyLine2 = GOriginY + UnitY * (minY - minY)
+        iyLine2 = GOriginY + UnitY * (minY1 - minY)
         g.DrawLine(color, ixLine1, iyLine1, ixLine2, iyLine2)
-        ' The full-height line is marked with a small circle at its top end.
+        ' The line is marked with a small circle at its top end.
         g.DrawEllipse(color, ixLine1, iyLine1, 3, 3)
         flushTimer.Enabled = True
 
@@ -178,7 +183,7 @@ Public Class Graph
         plotArea(valueX, currentsArray, colorsArray, False, 0)
     End Sub
     Public Sub plotArea(ByVal valueX As Double, ByVal currentsArray() As Double, ByVal colorsArray() As Pen, ByVal total As Boolean)
-        plotArea(valueX, currentsArray, colorsArray, True, CDbl(total))
+        plotArea(valueX, currentsArray, colorsArray, total, 0)
     End Sub
     Public Sub plotArea(ByVal valueX As Double, ByVal currentsArray() As Double, ByVal colorsArray() As Pen, ByVal percent As Boolean, ByVal total As Double)
         Dim ixLine As Double
@@ -246,17 +251,19 @@ Public Class Graph
         ''' </summary>
         Private gPen As New System.Drawing.Pen(Color.Red, 1)
         Public Function Pen(ByVal gradientVariable As Double)
-            ' The range only widens. The first value after a reset becomes the maximum.
+            ' The range only widens. The first value after a reset is both ends of it, so it spans
+            ' nothing and is drawn red.
             If gradientVariable >= maxGradient Then
                 maxGradient = gradientVariable
-            ElseIf gradientVariable < minGradient Then
+            End If
+            If gradientVariable < minGradient Then
                 minGradient = gradientVariable
             End If
 
             ' For example, a range of 0 to 10 and value 2.5 give 64, drawn as RGB(64, 0, 191),
             ' from blue toward red.
             colorValue = Math.Round(((gradientVariable - minGradient) / (maxGradient - minGradient)) * 255)
-            If colorValue > 255 Then colorValue = 255 Else If colorValue < 0 Then colorValue = 0
+            If colorValue > 255 Or Double.IsNaN(colorValue) Then colorValue = 255 Else If colorValue < 0 Then colorValue = 0
             gPen.Color = Color.FromArgb(CInt(colorValue), 0, CInt(255 - colorValue))
             Return gPen
         End Function

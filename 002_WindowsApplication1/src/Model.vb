@@ -1508,13 +1508,14 @@ Partial Public Class HuVECII
 
         ' voltage-dependent transitions between ICaL channel open and closed states
         fVmAct = 1.0 / (5.55 * Math.Exp(-(v + VshiftLCC) / 7) + 0.35 * Math.Exp(-(v + VshiftLCC) / 3500))
-        Dim fact As Double = Math.Exp(-v / RTF2)
 
         LCCVm(Vm, kcooo, kooco)
         LCCVm(Vm, kccoc, koccc)
 
-        ' Like CaNanoDomain, this guard writes the module Vm.
+        ' Like CaNanoDomain, this guard writes the module Vm, and the factor below is taken at
+        ' the Vm it leaves.
         If (Vm > -0.00001) And (Vm < 0.00001) Then Vm = 0.000011
+        Dim fact As Double = Math.Exp(-Vm / RTF2)
 
         Ca_loc = (ca_free + JLCC / gD_free * Cao * (Vm / RTF2 * fact) / (1.0 - fact)) / (1.0 + JLCC / gD_free * Vm / RTF2 / (1.0 - fact))
 
@@ -2292,7 +2293,7 @@ Partial Public Class HuVECII
 #Region "STEADY STATES"
 
     Public Sub calculateNCXSteadyState(ByVal frc As Double, ByVal v As Double, ByVal Nai As Double, ByVal Cai As Double,
-                       ByRef INCX As Double, ByRef INCX_Na As Double, ByRef INCX_Ca As Double, ByVal E1_NCX As Double, ByVal I1_NCX As Double, ByVal I2_NCX As Double,
+                       ByRef INCX As Double, ByRef INCX_Na As Double, ByRef INCX_Ca As Double, ByRef E1_NCX As Double, ByVal I1_NCX As Double, ByRef I2_NCX As Double,
                        ByRef dE1_NCXdt As Double, ByRef dI1_NCXdt As Double, ByRef dI2_NCXdt As Double)
 
         Dim Ca_phiIT, B1, A1, B2, A2, A3, np, eta_3, E1, eta_2, eta_1, Ca_phi As Double

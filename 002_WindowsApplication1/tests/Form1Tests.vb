@@ -51,7 +51,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub StartShowsAgainAfterARunThatFailed()
+        form.txtStimulus.Text = "x"
+        Assert.Throws(Of InvalidCastException)(Sub() form.ButtonStart.PerformClick())
+        Assert.True(form.ButtonStart.Visible)
+
+        ' A state file that another program holds fails the save at the end of the beat.
+        form.txtStimulus.Text = "-12"
+        form.txtInterval.Text = "5"
+        form.chkFwrite.Checked = True
+        Using held = File.Open("GBP07.csv", FileMode.Create, FileAccess.ReadWrite, FileShare.None)
+            Assert.Throws(Of IOException)(Sub() form.ButtonStart.PerformClick())
+        End Using
+        form.ButtonStart.PerformClick()
+        Assert.Equal(199, File.ReadAllLines("GBP07.csv").Length)
+    End Sub
+
+    <Fact>
     Public Sub ReplaceFileKeepsTheStateForTheNextWindow()
+        ' A file cut short is read as far as it goes; the defaults fill in and the beat is saved over it.
+        File.WriteAllLines("GBP07.csv", {"-85,"})
         form.chkFwrite.Checked = True
         form.txtInterval.Text = "20"
         form.ButtonStart.PerformClick()
@@ -81,6 +100,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EraseClearsTheBeatPanels()
+        form.cbErase.PerformClick()
         form.txtInterval.Text = "10"
         form.chkPlot.Checked = False
         form.ButtonStart.PerformClick()
