@@ -88,125 +88,128 @@ Partial Public Class Form_APClamp
     ''' </summary>
     Private Sub ButtonStart_Click(sender As System.Object, e As System.EventArgs) Handles ButtonStart.Click
         ButtonStart.Visible = False
-        ReadForm()
-        HV.DefaultValues()
+        Try
+            ReadForm()
+            HV.DefaultValues()
 
-        ' The graphs are built and cleared only on the first run, so later runs draw over earlier
-        ' traces until Erase is pressed.
-        If FirstSweep Then
-            DefineGraph()
-            Clear() : FirstSweep = False
-        End If
+            ' The graphs are built and cleared only on the first run, so later runs draw over earlier
+            ' traces until Erase is pressed.
+            If FirstSweep Then
+                DefineGraph()
+                Clear() : FirstSweep = False
+            End If
 
-        DrawAxes()
+            DrawAxes()
 
-        dt = 0.005
-        ' These override the pulse times read from the form. On the first click lastNum is 0, so
-        ' both are 0; on later clicks it holds the previous run's last index, so both are about
-        ' 500 ms at dt 0.005.
-        HV.VtestOn = lastNum * dt
-        HV.VtestOff = lastNum * dt
-        HV.PCaL = 14.21
-        HV.GK1 = 1.353
-        HV.GIKr = 0.0166
-        HV.fixCaconc = False
-        HV.clampMode = "Iclamp"
-        Num = 0 : sweepTime = 0
-        ' Free-running current-clamp sweep. Do...Loop Until runs at least once, and each step's Vm
-        ' is stored for the clamp sweeps to replay.
-        Do
-            My.Application.DoEvents()
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            originalDataV(Num) = HV.Vm
-            graphVm1.PlotPoint(sweepTime, HV.Vm, BlackPen)
-            graphIm1.PlotPoint(sweepTime, HV.ICaL, BlackPen)
-            graphIm1.PlotPoint(sweepTime, HV.IKr, BlackPen)
-            graphIm1.PlotPoint(sweepTime, HV.IK1, BluePen)
-            graphIm1.PlotPoint(sweepTime, HV.INCX, RedPen)
+            dt = 0.005
+            ' These override the pulse times read from the form. On the first click lastNum is 0, so
+            ' both are 0; on later clicks it holds the previous run's last index, so both are about
+            ' 500 ms at dt 0.005.
+            HV.VtestOn = lastNum * dt
+            HV.VtestOff = lastNum * dt
+            HV.PCaL = 14.21
+            HV.GK1 = 1.353
+            HV.GIKr = 0.0166
+            HV.fixCaconc = False
+            HV.clampMode = "Iclamp"
+            Num = 0 : sweepTime = 0
+            ' Free-running current-clamp sweep. Do...Loop Until runs at least once, and each step's Vm
+            ' is stored for the clamp sweeps to replay.
+            Do
+                My.Application.DoEvents()
+                HV.ModelCell(sweepTime, dt)
+                HV.EulerIntegration(dt)
+                originalDataV(Num) = HV.Vm
+                graphVm1.PlotPoint(sweepTime, HV.Vm, BlackPen)
+                graphIm1.PlotPoint(sweepTime, HV.ICaL, BlackPen)
+                graphIm1.PlotPoint(sweepTime, HV.IKr, BlackPen)
+                graphIm1.PlotPoint(sweepTime, HV.IK1, BluePen)
+                graphIm1.PlotPoint(sweepTime, HV.INCX, RedPen)
 
-            Num = Num + 1
-            sweepTime = sweepTime + dt
+                Num = Num + 1
+                sweepTime = sweepTime + dt
 
 
-        Loop Until sweepTime >= MaxX1
+            Loop Until sweepTime >= MaxX1
 
-        lastNum = Num - 1
-        ' Each clamp sweep sets every conductance again because an earlier sweep has zeroed one.
-        ' DefaultValues is only called at Start, so each sweep begins from the model state the
-        ' previous one left.
-        HV.PCaL = 14.21
-        HV.GK1 = 1.353
-        HV.GIKr = 0.0166
-        HV.fixCaconc = False
-        HV.clampMode = "Vclamp"
-        Num = 0 : sweepTime = 0
-        Do While sweepTime < MaxX1
-            My.Application.DoEvents()
-            HV.Vhold = originalDataV(Num + 1)
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            graphVm2.PlotPoint(sweepTime, HV.Vm, BlackPen)
-            graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, LimePen)
-            Num = Num + 1
-            sweepTime = sweepTime + dt
-        Loop
+            lastNum = Num - 1
+            ' Each clamp sweep sets every conductance again because an earlier sweep has zeroed one.
+            ' DefaultValues is only called at Start, so each sweep begins from the model state the
+            ' previous one left.
+            HV.PCaL = 14.21
+            HV.GK1 = 1.353
+            HV.GIKr = 0.0166
+            HV.fixCaconc = False
+            HV.clampMode = "Vclamp"
+            Num = 0 : sweepTime = 0
+            Do While sweepTime < MaxX1
+                My.Application.DoEvents()
+                HV.Vhold = originalDataV(Num)
+                HV.ModelCell(sweepTime, dt)
+                HV.EulerIntegration(dt)
+                graphVm2.PlotPoint(sweepTime, HV.Vm, BlackPen)
+                graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, LimePen)
+                Num = Num + 1
+                sweepTime = sweepTime + dt
+            Loop
 
-        ' IK1 removed.
-        lastNum = Num - 1
-        HV.PCaL = 14.21
-        HV.GK1 = 0
-        HV.GIKr = 0.0166
-        HV.fixCaconc = False
-        HV.clampMode = "Vclamp"
-        Num = 0 : sweepTime = 0
-        Do While sweepTime < MaxX1
-            My.Application.DoEvents()
-            HV.Vhold = originalDataV(Num)
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
-            Num = Num + 1
-            sweepTime = sweepTime + dt
-        Loop
+            ' IK1 removed.
+            lastNum = Num - 1
+            HV.PCaL = 14.21
+            HV.GK1 = 0
+            HV.GIKr = 0.0166
+            HV.fixCaconc = False
+            HV.clampMode = "Vclamp"
+            Num = 0 : sweepTime = 0
+            Do While sweepTime < MaxX1
+                My.Application.DoEvents()
+                HV.Vhold = originalDataV(Num)
+                HV.ModelCell(sweepTime, dt)
+                HV.EulerIntegration(dt)
+                graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
+                Num = Num + 1
+                sweepTime = sweepTime + dt
+            Loop
 
-        ' IKr removed.
-        HV.PCaL = 14.21
-        HV.GK1 = 1.353
-        HV.GIKr = 0
-        HV.fixCaconc = False
-        HV.clampMode = "Vclamp"
-        Num = 0 : sweepTime = 0
-        Do While sweepTime < MaxX1
-            My.Application.DoEvents()
-            HV.Vhold = originalDataV(Num)
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
-            Num = Num + 1
-            sweepTime = sweepTime + dt
-        Loop
+            ' IKr removed.
+            HV.PCaL = 14.21
+            HV.GK1 = 1.353
+            HV.GIKr = 0
+            HV.fixCaconc = False
+            HV.clampMode = "Vclamp"
+            Num = 0 : sweepTime = 0
+            Do While sweepTime < MaxX1
+                My.Application.DoEvents()
+                HV.Vhold = originalDataV(Num)
+                HV.ModelCell(sweepTime, dt)
+                HV.EulerIntegration(dt)
+                graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
+                Num = Num + 1
+                sweepTime = sweepTime + dt
+            Loop
 
-        ' ICaL removed with Ca concentration held fixed.
-        HV.PCaL = 0
-        HV.GK1 = 1.353
-        HV.GIKr = 0.0166
-        HV.fixCaconc = True
-        HV.clampMode = "Vclamp"
-        Num = 0 : sweepTime = 0
-        Do While sweepTime < MaxX1
-            My.Application.DoEvents()
-            HV.Vhold = originalDataV(Num)
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
-            graphIm2.PlotPoint(sweepTime, HV.INCX, RedPen)
-            graphIm2.PlotPoint(sweepTime, HV.ICaL, ChocolatePen)
-            Num = Num + 1
-            sweepTime = sweepTime + dt
-        Loop
+            ' ICaL removed with Ca concentration held fixed.
+            HV.PCaL = 0
+            HV.GK1 = 1.353
+            HV.GIKr = 0.0166
+            HV.fixCaconc = True
+            HV.clampMode = "Vclamp"
+            Num = 0 : sweepTime = 0
+            Do While sweepTime < MaxX1
+                My.Application.DoEvents()
+                HV.Vhold = originalDataV(Num)
+                HV.ModelCell(sweepTime, dt)
+                HV.EulerIntegration(dt)
+                graphIm2.PlotPoint(sweepTime, HV.Iapl_blk, BlackPen)
+                graphIm2.PlotPoint(sweepTime, HV.INCX, RedPen)
+                graphIm2.PlotPoint(sweepTime, HV.ICaL, ChocolatePen)
+                Num = Num + 1
+                sweepTime = sweepTime + dt
+            Loop
 
-        ButtonStart.Visible = True
+        Finally
+            ButtonStart.Visible = True
+        End Try
     End Sub
 
     Private Sub PeakSearch()
@@ -336,6 +339,8 @@ Partial Public Class Form_APClamp
     End Sub
 
     Private Sub cbErase_Click(sender As System.Object, e As System.EventArgs) Handles cbErase.Click
+        ' Graphs exist only after the first Start.
+        If graphVm1 Is Nothing Then Exit Sub
         graphVm1.Clear()
         graphIm2.Clear()
         graphVm2.Clear()

@@ -158,106 +158,109 @@ Partial Public Class Form_EADDAD
     Private Sub ButtonStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStart.Click
         ' Hidden while running so the DoEvents loop cannot start a second run inside the first.
         ButtonStart.Visible = False
-        ' Duration is read only on the first Start; later runs keep this sweep length and axis
-        ' even if the box changes. Example: 1600 ms gives x ticks every 200 ms.
-        If FirstDraw Then
-            MaxX1 = CDbl(txtDuration.Text)
-            IntervalX1 = MaxX1 / 8
-            DefineGraph()
-            Clear()
-            DrawAxes()
-            FirstDraw = False
-        End If
-        ' Defaults must come before ReadForm, which overwrites them with the form's values.
-        HV.DefaultValues()
-        ReadForm()
-        If IsFreezeSR Then
-            HV.freezeSR = 0
-        Else
-            HV.freezeSR = 1
-        End If
-        maxValue1 = 0
-        maxValue2 = 0
-        maxValue3 = 0
-        Repeat = 0
-        chartTime = 0
-        Do
-            ' Only the first sweep is stimulated; later repeats run with zero amplitude and clear
-            ' the plots first. ReadForm restores the amplitude on the next Start.
-            If Repeat >= 1 Then
-                HV.Samplitude = 0
+        Try
+            ' Duration is read only on the first Start; later runs keep this sweep length and axis
+            ' even if the box changes. Example: 1600 ms gives x ticks every 200 ms.
+            If FirstDraw Then
+                MaxX1 = CDbl(txtDuration.Text)
+                IntervalX1 = MaxX1 / 8
+                DefineGraph()
                 Clear()
+                DrawAxes()
+                FirstDraw = False
             End If
-            sweepTime = 0
+            ' Defaults must come before ReadForm, which overwrites them with the form's values.
+            HV.DefaultValues()
+            ReadForm()
+            If IsFreezeSR Then
+                HV.freezeSR = 0
+            Else
+                HV.freezeSR = 1
+            End If
+            maxValue1 = 0
+            maxValue2 = 0
+            maxValue3 = 0
+            Repeat = 0
+            chartTime = 0
             Do
-                ' DoEvents lets Reset and End clicks run inside this loop; Reset exits by pushing
-                ' sweepTime and Repeat past their limits.
-                My.Application.DoEvents()
-
-                ' chartTime is not reset between sweeps, so the added SR calcium is applied only
-                ' in the first sweep, on every step from 100 to 102 ms (about 2000 steps at dt
-                ' 0.001).
-                If IsAddCaNa Then
-                    If chartTime >= 100 And chartTime < 102 Then
-                        HV.Ca_SRup = CDbl(txtCaplus.Text)
-                    End If
-                Else
-                    ' With Add Ca/Na off, Ca_SRup is overwritten with this constant on every step,
-                    ' so whatever the model computes for it is replaced each step.
-                    HV.Ca_SRup = 0.8153211579670477
+                ' Only the first sweep is stimulated; later repeats run with zero amplitude and clear
+                ' the plots first. ReadForm restores the amplitude on the next Start.
+                If Repeat >= 1 Then
+                    HV.Samplitude = 0
+                    Clear()
                 End If
-                If freezeINaL Then
-                    If Repeat = 0 Then
-                        graphVm1.PlotLine(Tfreeze, MinY1, Tfreeze, MaxY1, RedPen)
+                sweepTime = 0
+                Do
+                    ' DoEvents lets Reset and End clicks run inside this loop; Reset exits by pushing
+                    ' sweepTime and Repeat past their limits.
+                    My.Application.DoEvents()
+
+                    ' chartTime is not reset between sweeps, so the added SR calcium is applied only
+                    ' in the first sweep, on every step from 100 to 102 ms (about 2000 steps at dt
+                    ' 0.001).
+                    If IsAddCaNa Then
+                        If chartTime >= 100 And chartTime < 102 Then
+                            HV.Ca_SRup = CDbl(txtCaplus.Text)
+                        End If
+                    Else
+                        ' With Add Ca/Na off, Ca_SRup is overwritten with this constant on every step,
+                        ' so whatever the model computes for it is replaced each step.
+                        HV.Ca_SRup = 0.8153211579670477
                     End If
-                    If Repeat = 0 Then
-                        graphINaLgate.PlotLine(Tfreeze, MinY7, Tfreeze, MaxY7, RedPen)
-                    End If
-                    ' chartTime keeps counting across repeats, so once it passes Tfreeze every
-                    ' later sweep runs with the slow gate held at zero from its start.
-                    If chartTime > Tfreeze Then
-                        HV.fixzero_INaLslowgate = 0
+                    If freezeINaL Then
+                        If Repeat = 0 Then
+                            graphVm1.PlotLine(Tfreeze, MinY1, Tfreeze, MaxY1, RedPen)
+                        End If
+                        If Repeat = 0 Then
+                            graphINaLgate.PlotLine(Tfreeze, MinY7, Tfreeze, MaxY7, RedPen)
+                        End If
+                        ' chartTime keeps counting across repeats, so once it passes Tfreeze every
+                        ' later sweep runs with the slow gate held at zero from its start.
+                        If chartTime > Tfreeze Then
+                            HV.fixzero_INaLslowgate = 0
+                        Else
+                            HV.fixzero_INaLslowgate = 1
+                        End If
                     Else
                         HV.fixzero_INaLslowgate = 1
                     End If
-                Else
-                    HV.fixzero_INaLslowgate = 1
-                End If
-                ' Fixed step of 0.001 ms, so a 1600 ms sweep takes 1.6 million steps.
-                dt = 0.001
-                ' The extra parentheses pass a copy of sweepTime, so the integrator cannot change
-                ' the loop clock even if it takes the argument ByRef.
-                HV.ConvIntegration((sweepTime), dt)
-                If HV.Fb > maxValue1 Then
-                    maxValue1 = HV.Fb
-                End If
-                If HV.Cafree_blk > maxValue2 Then
-                    maxValue2 = HV.Cafree_blk
-                End If
-                ' Holds the last time after 100 ms at which Vm lies between -78.5 and -78 mV,
-                ' counted from 53 ms; later matches overwrite earlier ones.
-                If sweepTime > 100 And HV.Vm < -78 And HV.Vm > -78.5 Then
-                    maxValue3 = sweepTime - 53
-                End If
+                    ' Fixed step of 0.001 ms, so a 1600 ms sweep takes 1.6 million steps.
+                    dt = 0.001
+                    ' The extra parentheses pass a copy of sweepTime, so the integrator cannot change
+                    ' the loop clock even if it takes the argument ByRef.
+                    HV.ConvIntegration((sweepTime), dt)
+                    If HV.Fb > maxValue1 Then
+                        maxValue1 = HV.Fb
+                    End If
+                    If HV.Cafree_blk > maxValue2 Then
+                        maxValue2 = HV.Cafree_blk
+                    End If
+                    ' Holds the last time after 100 ms at which Vm lies between -78.5 and -78 mV,
+                    ' counted from 53 ms; later matches overwrite earlier ones.
+                    If sweepTime > 100 And HV.Vm < -78 And HV.Vm > -78.5 Then
+                        maxValue3 = sweepTime - 53
+                    End If
 
-                ' A point is plotted about every 51 steps, roughly every 0.05 ms of model time,
-                ' rather than on every step.
-                If TtoPlot > maxTtoPlot Then
-                    PlotResults()
-                    TtoPlot = 0
-                Else
-                    TtoPlot += dt
-                End If
+                    ' A point is plotted about every 51 steps, roughly every 0.05 ms of model time,
+                    ' rather than on every step.
+                    If TtoPlot > maxTtoPlot Then
+                        PlotResults()
+                        TtoPlot = 0
+                    Else
+                        TtoPlot += dt
+                    End If
 
-                ' sweepTime restarts each repeat and drives the plots; chartTime runs over the
-                ' whole Start and drives the Ca and INaL timing.
-                sweepTime += dt
-                chartTime += dt
-            Loop While sweepTime < MaxX1
-            WritetxtBox()
-            Repeat += 1
-        Loop While Repeat < maxRepeat
-        ButtonStart.Visible = True
+                    ' sweepTime restarts each repeat and drives the plots; chartTime runs over the
+                    ' whole Start and drives the Ca and INaL timing.
+                    sweepTime += dt
+                    chartTime += dt
+                Loop While sweepTime < MaxX1
+                WritetxtBox()
+                Repeat += 1
+            Loop While Repeat < maxRepeat
+        Finally
+            ButtonStart.Visible = True
+        End Try
     End Sub
 
     Private Sub fixSlowVariables()
@@ -365,6 +368,8 @@ Partial Public Class Form_EADDAD
     End Sub
 
     Private Sub cbErase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbErase.Click
+        ' Graphs exist only after the first Start.
+        If graphVm1 Is Nothing Then Exit Sub
         Clear()
         DrawAxes()
     End Sub

@@ -136,101 +136,104 @@ Public Class Form_General
 #End Region
     Private Sub ButtonStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStart.Click
         ButtonStart.Visible = False
-        ' Each box is converted from text implicitly. Text that is not a number raises an
-        ' exception before the model runs.
-        Call ReadForm()
-        ' Graphs are built only when elapsedTime is 0. Later Starts reuse them, so the time course
-        ' continues across runs.
-        If elapsedTime = 0 Then
-            DefineGraph()
-            Call Clear()
-            graphTimeCourse6.DrawAxis(IntervalX6, IntervalY6, "", 12)
-            DrawAxes()
-        End If
+        Try
+            ' Each box is converted from text implicitly. Text that is not a number raises an
+            ' exception before the model runs.
+            Call ReadForm()
+            ' Graphs are built only when elapsedTime is 0. Later Starts reuse them, so the time course
+            ' continues across runs.
+            If elapsedTime = 0 Then
+                DefineGraph()
+                Call Clear()
+                graphTimeCourse6.DrawAxis(IntervalX6, IntervalY6, "", 12)
+                DrawAxes()
+            End If
 
-        ' The cell state is loaded from the CSV once per Start, before the first sweep.
-        CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
-        numSweep = 0
-        While numSweep < RepeatN
-            Call ResetMeasurements()
-            DrawAxes()
-            TtoPlot = 0
-            sweepTime = 0
-            While sweepTime < HV.SInterval
-                ' DoEvents lets the window process clicks while the loop runs; that is how cbReset
-                ' is seen mid-run. ButtonStart stays hidden so a second Start cannot begin a
-                ' nested run.
-                My.Application.DoEvents()
-                HV.ModelCell(sweepTime, dt)
-                ' Vrest and Carest keep the last values from at least 1 ms before the test
-                ' stimulus starts.
-                If sweepTime < HV.ItestOn - 1 Then
-                    HV.Vrest = HV.Vm
-                    HV.Carest_blk = HV.Cafree_blk
-                End If
-                ' Vmaxpl ends as Vm at about 10 ms after the stimulus ends.
-                If sweepTime < HV.ItestOff + 10 Then
-                    HV.Vmaxpl = HV.Vm
-                End If
-
-                ' mV per ms equals V/s. Example: a 4 mV rise in one 0.02 ms step gives 200 V/s.
-                ' preV carries over between sweeps and runs, and starts at 0.
-                slopeVmax = (HV.Vm - preV) / dt
-                preV = HV.Vm
-
-                ' Slope extremes count only from one step after the stimulus ends, so the
-                ' stimulus-driven jump is excluded.
-                If sweepTime > HV.ItestOff + dt Then
-                    If slopeVmax > maxValue1 Then maxValue1 = slopeVmax
-                    If slopeVmax < minValue1 Then minValue1 = slopeVmax
-                    If (HV.Vm > -80) And (HV.Vm < -60) Then
-                        sumRep = sumRep + slopeVmax
-                        NsumRep = NsumRep + 1
+            ' The cell state is loaded from the CSV once per Start, before the first sweep.
+            CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
+            numSweep = 0
+            While numSweep < RepeatN
+                Call ResetMeasurements()
+                DrawAxes()
+                TtoPlot = 0
+                sweepTime = 0
+                While sweepTime < HV.SInterval
+                    ' DoEvents lets the window process clicks while the loop runs; that is how cbReset
+                    ' is seen mid-run. ButtonStart stays hidden so a second Start cannot begin a
+                    ' nested run.
+                    My.Application.DoEvents()
+                    HV.ModelCell(sweepTime, dt)
+                    ' Vrest and Carest keep the last values from at least 1 ms before the test
+                    ' stimulus starts.
+                    If sweepTime < HV.ItestOn - 1 Then
+                        HV.Vrest = HV.Vm
+                        HV.Carest_blk = HV.Cafree_blk
+                    End If
+                    ' Vmaxpl ends as Vm at about 10 ms after the stimulus ends.
+                    If sweepTime < HV.ItestOff + 10 Then
+                        HV.Vmaxpl = HV.Vm
                     End If
 
-                End If
+                    ' mV per ms equals V/s. Example: a 4 mV rise in one 0.02 ms step gives 200 V/s.
+                    ' preV carries over between sweeps and runs, and starts at 0.
+                    slopeVmax = (HV.Vm - preV) / dt
+                    preV = HV.Vm
 
-                If HV.Cafree_blk > maxValue2 Then maxValue2 = HV.Cafree_blk
-                ' maxValue3 ends as the last time after 100 ms that Vm fell in this 0.1 mV band,
-                ' minus 53 ms, and is shown as APD. It is only caught if Vm changes by less than
-                ' 0.1 mV in one step; if the band is never hit it stays 0.
-                If sweepTime > 100 And HV.Vm < -78 And HV.Vm > -78.1 Then maxValue3 = sweepTime - 53
-                If HV.Cafree_iz > maxValue4 Then maxValue4 = HV.Cafree_iz
-                If HV.Cafree_jnc > maxValue5 Then maxValue5 = HV.Cafree_jnc
+                    ' Slope extremes count only from one step after the stimulus ends, so the
+                    ' stimulus-driven jump is excluded.
+                    If sweepTime > HV.ItestOff + dt Then
+                        If slopeVmax > maxValue1 Then maxValue1 = slopeVmax
+                        If slopeVmax < minValue1 Then minValue1 = slopeVmax
+                        If (HV.Vm > -80) And (HV.Vm < -60) Then
+                            sumRep = sumRep + slopeVmax
+                            NsumRep = NsumRep + 1
+                        End If
 
-                If HV.Ca_ndLR < HV.minCa_ndLR Then HV.minCa_ndLR = HV.Ca_ndLR
-                ' Net Yooc to Yooo and Ycoc to Ycoo transitions are integrated over the 50 ms
-                ' after VtestOn.
-                If (sweepTime > HV.VtestOn) And (sweepTime < HV.VtestOn + 50) Then
-                    FluxL = FluxL + (HV.kYoocYooo * HV.Yooc - HV.kYoooYooc * HV.Yooo) * dt
-                    FluxR = FluxR + (HV.kYcocYcoo * HV.Ycoc - HV.kYcooYcoc * HV.Ycoo) * dt
+                    End If
+
+                    If HV.Cafree_blk > maxValue2 Then maxValue2 = HV.Cafree_blk
+                    ' maxValue3 ends as the last time after 100 ms that Vm fell in this 0.1 mV band,
+                    ' minus 53 ms, and is shown as APD. It is only caught if Vm changes by less than
+                    ' 0.1 mV in one step; if the band is never hit it stays 0.
+                    If sweepTime > 100 And HV.Vm < -78 And HV.Vm > -78.1 Then maxValue3 = sweepTime - 53
+                    If HV.Cafree_iz > maxValue4 Then maxValue4 = HV.Cafree_iz
+                    If HV.Cafree_jnc > maxValue5 Then maxValue5 = HV.Cafree_jnc
+
+                    If HV.Ca_ndLR < HV.minCa_ndLR Then HV.minCa_ndLR = HV.Ca_ndLR
+                    ' Net Yooc to Yooo and Ycoc to Ycoo transitions are integrated over the 50 ms
+                    ' after VtestOn.
+                    If (sweepTime > HV.VtestOn) And (sweepTime < HV.VtestOn + 50) Then
+                        FluxL = FluxL + (HV.kYoocYooo * HV.Yooc - HV.kYoooYooc * HV.Yooo) * dt
+                        FluxR = FluxR + (HV.kYcocYcoo * HV.Ycoc - HV.kYcooYcoc * HV.Ycoo) * dt
+                    End If
+                    If chkPlot.Checked Then
+                        ' Only the first MaxX1 ms of a sweep are plotted, matching the x range of the
+                        ' sweep graphs.
+                        If sweepTime < MaxX1 Then PlotResultsA()
+                    End If
+                    sweepTime = sweepTime + dt
+                    elapsedTime = elapsedTime + dt
+                End While
+                ' minValue1 is replaced by the mean slope while Vm was between -80 and -60 mV. If Vm
+                ' never entered that band, NsumRep is 0 and the Double division gives NaN rather than
+                ' an error.
+                minValue1 = sumRep / NsumRep
+                Call WritetxtBox()
+                ' The state at the end of each sweep goes to the same file that ReadCSV loads at the
+                ' next Start, so a later run resumes from it.
+                If chkFwrite.Checked Then
+                    CSVReadAndWrite.CreateNewCSV(CsvFileName, HV, names1)
+                    CSVReadAndWrite.WriteCSV(CsvFileName, sweepTime, HV, 1, names1)
                 End If
-                If chkPlot.Checked Then
-                    ' Only the first MaxX1 ms of a sweep are plotted, matching the x range of the
-                    ' sweep graphs.
-                    If sweepTime < MaxX1 Then PlotResultsA()
-                End If
-                sweepTime = sweepTime + dt
-                elapsedTime = elapsedTime + dt
+                Call plotresultsB()
+                ' Wraps the time-course axis after MaxX6 seconds (400 s). The next Start then sees
+                ' elapsedTime 0 and rebuilds and clears every graph.
+                If elapsedTime > MaxX6 * 1000 Then elapsedTime = 0
+                numSweep = numSweep + 1
             End While
-            ' minValue1 is replaced by the mean slope while Vm was between -80 and -60 mV. If Vm
-            ' never entered that band, NsumRep is 0 and the Double division gives NaN rather than
-            ' an error.
-            minValue1 = sumRep / NsumRep
-            Call WritetxtBox()
-            ' The state at the end of each sweep goes to the same file that ReadCSV loads at the
-            ' next Start, so a later run resumes from it.
-            If chkFwrite.Checked Then
-                CSVReadAndWrite.CreateNewCSV(CsvFileName, HV, names1)
-                CSVReadAndWrite.WriteCSV(CsvFileName, sweepTime, HV, 1, names1)
-            End If
-            Call plotresultsB()
-            ' Wraps the time-course axis after MaxX6 seconds (400 s). The next Start then sees
-            ' elapsedTime 0 and rebuilds and clears every graph.
-            If elapsedTime > MaxX6 * 1000 Then elapsedTime = 0
-            numSweep = numSweep + 1
-        End While
-        ButtonStart.Visible = True
+        Finally
+            ButtonStart.Visible = True
+        End Try
     End Sub
     Public Sub ReadForm()
         If chkBS.Checked Then

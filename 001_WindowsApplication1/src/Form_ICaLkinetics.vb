@@ -116,6 +116,8 @@ Public Class Form_ICaLkinetics
         ' calls fail on Nothing.
         DrawAxes()
         ReadForm()
+        ' Hidden while the sweeps run, so a click taken through DoEvents cannot start a nested run.
+        ButtonStart.Visible = False
         PlotData()
         '------------------------------
         'Calculate prob of Vm gate
@@ -230,6 +232,7 @@ Public Class Form_ICaLkinetics
             mEtan2 = 1.9 / (256000 * Math.Exp(HV.Vm / -5) + 640 * Math.Exp(HV.Vm / -2000))
             HV.Vm += 0.01
         Loop Until HV.Vm >= maxX4
+        ButtonStart.Visible = True
     End Sub
     Private Sub ReadForm()
         ' Each line converts the text to Double implicitly with the current culture. Empty or

@@ -92,42 +92,45 @@ Public Class Form_RyRtransient
         ' Hidden for the whole run so a click handled through DoEvents cannot start a second,
         ' nested run.
         ButtonStart.Visible = False
-        ReadForm()
+        Try
+            ReadForm()
 
-        ' While DefineG is True, every Start rebuilds and clears all five graphs.
-        If DefineG Then
-            DefineGraph()
-            Clear()
-        End If
-        ' Runs after ReadForm. names1 gives the names of the starting values taken from
-        ' CsvFileName into HV.
-        CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
-        ' Draws the marker lines at HV.ItestOn and HV.ItestOff, so it must follow the CSV read.
-        DrawAxes()
-
-        sweepTime = 0
-        Do
-            ' Lets the form repaint and handle clicks during the long loop, so End can stop a run.
-            My.Application.DoEvents()
-            HV.ModelCell(sweepTime, dt)
-            ' Mean open-to-closed rate, weighted by how full each of the four open states is (the
-            ' same four summed into pO). For example, Yoco=0.2 at rate 1 and Yooo=0.2 at rate 3,
-            ' with the others 0, gives (0.2+0.6)/0.4 = 2. If all four states are 0, the result is
-            ' NaN.
-            weightkoc = (HV.Yoco * HV.kYocoYocc + HV.Ycco * HV.kYccoYccc + HV.Ycoo * HV.kYcooYcoc + HV.Yooo * HV.kYoooYooc) / (HV.Yoco + HV.Ycco + HV.Ycoo + HV.Yooo)
-            ' Closed-to-open counterpart, weighted over the four matching closed states. It gives
-            ' NaN when they are all 0.
-            weightkco = (HV.Yocc * HV.kYoccYoco + HV.Yccc * HV.kYcccYcco + HV.Ycoc * HV.kYcocYcoo + HV.Yooc * HV.kYoocYooo) / (HV.Yocc + HV.Yccc + HV.Ycoc + HV.Yooc)
-            ' The model runs from 0, but only the open interval MinX1 to MaxX1 is drawn. With dt =
-            ' 0.001 that is about 48000 silent steps before plotting starts.
-            If sweepTime > MinX1 And sweepTime < MaxX1 Then
-                PlotResults()
+            ' While DefineG is True, every Start rebuilds and clears all five graphs.
+            If DefineG Then
+                DefineGraph()
+                Clear()
             End If
-            sweepTime = sweepTime + dt
+            ' Runs after ReadForm. names1 gives the names of the starting values taken from
+            ' CsvFileName into HV.
+            CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
+            ' Draws the marker lines at HV.ItestOn and HV.ItestOff, so it must follow the CSV read.
+            DrawAxes()
+
+            sweepTime = 0
+            Do
+                ' Lets the form repaint and handle clicks during the long loop, so End can stop a run.
+                My.Application.DoEvents()
+                HV.ModelCell(sweepTime, dt)
+                ' Mean open-to-closed rate, weighted by how full each of the four open states is (the
+                ' same four summed into pO). For example, Yoco=0.2 at rate 1 and Yooo=0.2 at rate 3,
+                ' with the others 0, gives (0.2+0.6)/0.4 = 2. If all four states are 0, the result is
+                ' NaN.
+                weightkoc = (HV.Yoco * HV.kYocoYocc + HV.Ycco * HV.kYccoYccc + HV.Ycoo * HV.kYcooYcoc + HV.Yooo * HV.kYoooYooc) / (HV.Yoco + HV.Ycco + HV.Ycoo + HV.Yooo)
+                ' Closed-to-open counterpart, weighted over the four matching closed states. It gives
+                ' NaN when they are all 0.
+                weightkco = (HV.Yocc * HV.kYoccYoco + HV.Yccc * HV.kYcccYcco + HV.Ycoc * HV.kYcocYcoo + HV.Yooc * HV.kYoocYooo) / (HV.Yocc + HV.Yccc + HV.Ycoc + HV.Yooc)
+                ' The model runs from 0, but only the open interval MinX1 to MaxX1 is drawn. With dt =
+                ' 0.001 that is about 48000 silent steps before plotting starts.
+                If sweepTime > MinX1 And sweepTime < MaxX1 Then
+                    PlotResults()
+                End If
+                sweepTime = sweepTime + dt
             
-        Loop Until sweepTime >= MaxX1
-        WritetxtBox()
-        ButtonStart.Visible = True
+            Loop Until sweepTime >= MaxX1
+            WritetxtBox()
+        Finally
+            ButtonStart.Visible = True
+        End Try
         If IsRecord Then sw1.Close()
     End Sub
 

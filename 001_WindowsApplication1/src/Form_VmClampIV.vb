@@ -178,157 +178,162 @@ Public Class Form_VmClampIV
         ' Start stays hidden while the run is in progress. DoEvents inside the loops lets clicks
         ' through, and a second Start would begin a nested run.
         ButtonStart.Visible = False
-        Call ReadForm()
-        ' Graphs are created once. Later Start clicks only redraw axes, so traces from earlier
-        ' runs stay on screen.
-        If firstSweep Then
-            DefineGraph()
-            ClearGraph()
-            firstSweep = False
-        End If
-        Call CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
-        Call DrawAxes()
-        '*********************************Make VC*******************************
-        HV.Vtest = HV.Vhold
-        ' Conditioning run at the holding voltage: 10000 ms at 0.02 ms is 500,000 steps. The end
-        ' state is saved to CsvFileNameVC, so every test sweep starts from the same settled cell.
-        dt = 0.02 ' ms
-        sweepTime = 0 ' ms
-        Do
-            HV.ModelCell(sweepTime, dt)
-            HV.EulerIntegration(dt)
-            sweepTime += dt
-        Loop While sweepTime < 10000
-        Call CSVReadAndWrite.CreateNewCSV(CsvFileNameVC, HV, names1)
-        Call CSVReadAndWrite.WriteCSV(CsvFileNameVC, sweepTime, HV, 1, names1)
-        '*******************************I-V*******************************************
-        dt = 0.02 ' ms
-        ' Finish make VC                     
-        ' PPS 40 Measuring peak I 50-> reading csv file of vclamp
-
-
-        HV.testV = HV.Vhold + HV.VtestInterval
-        numSweep = 0
-        Do
-            ' DoEvents keeps the form responsive during the long run. Erase can clear the graphs
-            ' mid-run.
-            My.Application.DoEvents()
-            ' Each sweep reloads the conditioned state. Without this, each step would start from
-            ' wherever the previous sweep ended.
-            CSVReadAndWrite.ReadCSV(CsvFileNameVC, HV, names1)
-            maxRyR = 0
-            maxICaL = 0
-            maxCablk = 0
-            maxdCablkdt = 0
-            maxFb = 0
-            finalICaL = 0
-            Fluxooc = 0
-            Fluxcoc = 0
-            Fluxccc = 0
-            Fluxocc = 0
-            TtoPlot = 0
-            ' Sweeps use a tenfold smaller step than the conditioning run. Running to MaxX1 = 100
-            ' ms gives 50,000 steps per sweep.
-            dt = 0.002 ' ms
-            HV.Vtest = HV.testV
-            previousYcoo = 0
-            noplot = False
-            sweepTime = 0
+        Try
+            Call ReadForm()
+            ' Graphs are created once. Later Start clicks only redraw axes, so traces from earlier
+            ' runs stay on screen.
+            If firstSweep Then
+                DefineGraph()
+                ClearGraph()
+                firstSweep = False
+            End If
+            Call CSVReadAndWrite.ReadCSV(CsvFileName, HV, names1)
+            Call DrawAxes()
+            '*********************************Make VC*******************************
+            HV.Vtest = HV.Vhold
+            ' Conditioning run at the holding voltage: 10000 ms at 0.02 ms is 500,000 steps. The end
+            ' state is saved to CsvFileNameVC, so every test sweep starts from the same settled cell.
+            dt = 0.02 ' ms
+            sweepTime = 0 ' ms
             Do
-                My.Application.DoEvents()
                 HV.ModelCell(sweepTime, dt)
-                ' Net flux for each state pair is forward minus backward transfer, summed over the
-                ' 50 ms after onset only.
-                If sweepTime > HV.VtestOn And sweepTime < (HV.VtestOn + 50) Then
-                    Fluxooc += (HV.kYoocYooo * HV.Yooc - HV.kYoooYooc * HV.Yooo) * dt
-                    Fluxcoc += (HV.kYcocYcoo * HV.Ycoc - HV.kYcooYcoc * HV.Ycoo) * dt
-                    Fluxccc += (HV.kYcccYcco * HV.Yccc - HV.kYccoYccc * HV.Ycco) * dt
-                    Fluxocc += (HV.kYoccYoco * HV.Yocc - HV.kYocoYocc * HV.Yoco) * dt
-                End If
-                FluxL = Fluxooc
-                fluxR = Fluxcoc + Fluxccc + Fluxocc
+                HV.EulerIntegration(dt)
+                sweepTime += dt
+            Loop While sweepTime < 10000
+            Call CSVReadAndWrite.CreateNewCSV(CsvFileNameVC, HV, names1)
+            Call CSVReadAndWrite.WriteCSV(CsvFileNameVC, sweepTime, HV, 1, names1)
+            '*******************************I-V*******************************************
+            dt = 0.02 ' ms
+            ' Finish make VC                     
+            ' PPS 40 Measuring peak I 50-> reading csv file of vclamp
 
-                If chkPlot.Checked Then Call PlotResults() ' 0.001ms
-                ' The baseline is the value on the last step before 1 ms ahead of onset. Peaks in
-                ' PeakSearch are measured from these values.
-                If sweepTime < (HV.VtestOn - 1) Then
-                    ICaLzero = HV.ICaL
-                    Cablkzero = HV.Cafree_blk
-                    dCablkdtzero = HV.dCatot_blkdt
-                End If
 
-                Call PeakSearch()
-                ' Two ms after onset, the first step where Ycoo falls below 0.9999 of its previous
-                ' value writes the text boxes. noplot then latches, so this happens at most once
-                ' per sweep. previousYcoo is updated on every step, so the comparison is always
-                ' step to step.
-                If noplot = False And sweepTime > (HV.VtestOn + 2) Then
-                    If HV.Ycoo < previousYcoo * 0.9999 Then
-                        TextBox1.Text = Format(HV.Ca_nd0R * 1000, "###.##")
-                        TextBox2.Text = Format(HV.Vtest, "###.# mV")
-                        noplot = True
-                        previousYcoo = HV.Ycoo
+            HV.testV = HV.Vhold + HV.VtestInterval
+            numSweep = 0
+            Do
+                ' DoEvents keeps the form responsive during the long run. Erase can clear the graphs
+                ' mid-run.
+                My.Application.DoEvents()
+                ' Each sweep reloads the conditioned state. Without this, each step would start from
+                ' wherever the previous sweep ended.
+                CSVReadAndWrite.ReadCSV(CsvFileNameVC, HV, names1)
+                maxRyR = 0
+                maxICaL = 0
+                maxCablk = 0
+                maxdCablkdt = 0
+                maxFb = 0
+                finalICaL = 0
+                Fluxooc = 0
+                Fluxcoc = 0
+                Fluxccc = 0
+                Fluxocc = 0
+                TtoPlot = 0
+                ' Sweeps use a tenfold smaller step than the conditioning run. Running to MaxX1 = 100
+                ' ms gives 50,000 steps per sweep.
+                dt = 0.002 ' ms
+                HV.Vtest = HV.testV
+                previousYcoo = 0
+                noplot = False
+                sweepTime = 0
+                Do
+                    My.Application.DoEvents()
+                    Call fixSlowVariables()
+                    HV.ModelCell(sweepTime, dt)
+                    ' Net flux for each state pair is forward minus backward transfer, summed over the
+                    ' 50 ms after onset only.
+                    If sweepTime > HV.VtestOn And sweepTime < (HV.VtestOn + 50) Then
+                        Fluxooc += (HV.kYoocYooo * HV.Yooc - HV.kYoooYooc * HV.Yooo) * dt
+                        Fluxcoc += (HV.kYcocYcoo * HV.Ycoc - HV.kYcooYcoc * HV.Ycoo) * dt
+                        Fluxccc += (HV.kYcccYcco * HV.Yccc - HV.kYccoYccc * HV.Ycco) * dt
+                        Fluxocc += (HV.kYoccYoco * HV.Yocc - HV.kYocoYocc * HV.Yoco) * dt
+                    End If
+                    FluxL = Fluxooc
+                    fluxR = Fluxcoc + Fluxccc + Fluxocc
+
+                    If chkPlot.Checked Then Call PlotResults() ' 0.001ms
+                    ' The baseline is the value on the last step before 1 ms ahead of onset. Peaks in
+                    ' PeakSearch are measured from these values.
+                    If sweepTime < (HV.VtestOn - 1) Then
+                        ICaLzero = HV.ICaL
+                        Cablkzero = HV.Cafree_blk
+                        Fbzero = HV.Fb
+                        dCablkdtzero = HV.dCatot_blkdt
+                    End If
+
+                    Call PeakSearch()
+                    ' Two ms after onset, the first step where Ycoo falls below 0.9999 of its previous
+                    ' value writes the text boxes. noplot then latches, so this happens at most once
+                    ' per sweep. previousYcoo is updated on every step, so the comparison is always
+                    ' step to step.
+                    If noplot = False And sweepTime > (HV.VtestOn + 2) Then
+                        If HV.Ycoo < previousYcoo * 0.9999 Then
+                            TextBox1.Text = Format(HV.Ca_nd0R * 1000, "###.##")
+                            TextBox2.Text = Format(HV.Vtest, "###.# mV")
+                            noplot = True
+                            previousYcoo = HV.Ycoo
+                        Else
+                            previousYcoo = HV.Ycoo
+                        End If
                     Else
                         previousYcoo = HV.Ycoo
                     End If
-                Else
-                    previousYcoo = HV.Ycoo
-                End If
-                sweepTime += dt
-            Loop Until sweepTime >= MaxX1
-            finalICaL = maxICaL
-            Call WritetxtBox()
-            ' One row is written per sweep: 0 = test voltage, 1 = peak |ΔICaL|, 2 = peak rise of
-            ' Cafree_blk, 3 = peak Fb rise, 4 = peak rise of dCatot_blkdt. Columns 5–8 later hold
-            ' 1–4 normalized.
-            Results(numSweep, 0) = HV.testV
-            Results(numSweep, 1) = finalICaL
-            Results(numSweep, 2) = maxCablk
-            Results(numSweep, 3) = maxFb
-            Results(numSweep, 4) = maxdCablkdt
-            HV.testV += HV.VtestInterval
-            numSweep += 1
-        Loop While HV.testV < 30
-        ' Only these four maxima are reset before the pass over all sweeps.
-        maxICaL = 0
-        maxCablk = 0
-        maxFb = 0
-        maxRyR = 0
+                    sweepTime += dt
+                Loop Until sweepTime >= MaxX1
+                finalICaL = maxICaL
+                Call WritetxtBox()
+                ' One row is written per sweep: 0 = test voltage, 1 = peak |ΔICaL|, 2 = peak rise of
+                ' Cafree_blk, 3 = peak Fb rise, 4 = peak rise of dCatot_blkdt. Columns 5–8 later hold
+                ' 1–4 normalized.
+                Results(numSweep, 0) = HV.testV
+                Results(numSweep, 1) = finalICaL
+                Results(numSweep, 2) = maxCablk
+                Results(numSweep, 3) = maxFb
+                Results(numSweep, 4) = maxdCablkdt
+                HV.testV += HV.VtestInterval
+                numSweep += 1
+            Loop While HV.testV < 30
+            ' Only these four maxima are reset before the pass over all sweeps.
+            maxICaL = 0
+            maxCablk = 0
+            maxFb = 0
+            maxRyR = 0
 
-        For jj = 0 To numSweep - 1
-            If Results(jj, 1) > maxICaL Then
-                maxICaL = Results(jj, 1)
-            End If
-            If Results(jj, 2) > maxCablk Then
-                maxCablk = Results(jj, 2)
-            End If
-            If Results(jj, 3) > maxFb Then
-                maxFb = Results(jj, 3)
-            End If
-            If Results(jj, 4) > maxdCablkdt Then
-                maxdCablkdt = Results(jj, 4)
-            End If
-        Next
-        ' Each column is divided by its largest value over all sweeps. For example, peaks 2, 4 and
-        ' 8 become 0.25, 0.5 and 1. If every sweep gave 0, Double division yields NaN rather than
-        ' an exception.
-        For jj = 0 To numSweep - 1
-            Results(jj, 5) = Results(jj, 1) / maxICaL
-            Results(jj, 6) = Results(jj, 2) / maxCablk
-            Results(jj, 7) = Results(jj, 3) / maxFb
-            Results(jj, 8) = Results(jj, 4) / maxdCablkdt
-        Next
-        For jj = 0 To numSweep - 1
-            ' Test voltages below 51 mV are plotted with the normalized current negated, so they
-            ' point down on the −1 to 0.5 axis. The dCatot_blkdt curve is always negated.
-            If Results(jj, 0) < 51 Then
-                graphTimeChange6.PlotPoint(Results(jj, 0), -Results(jj, 5), RedPen3)
-            Else
-                graphTimeChange6.PlotPoint(Results(jj, 0), Results(jj, 5), RedPen3)
-            End If
-            graphTimeChange6.PlotPoint(Results(jj, 0), -Results(jj, 8), BluePen3)
-        Next
-        ButtonStart.Visible = True
+            For jj = 0 To numSweep - 1
+                If Results(jj, 1) > maxICaL Then
+                    maxICaL = Results(jj, 1)
+                End If
+                If Results(jj, 2) > maxCablk Then
+                    maxCablk = Results(jj, 2)
+                End If
+                If Results(jj, 3) > maxFb Then
+                    maxFb = Results(jj, 3)
+                End If
+                If Results(jj, 4) > maxdCablkdt Then
+                    maxdCablkdt = Results(jj, 4)
+                End If
+            Next
+            ' Each column is divided by its largest value over all sweeps. For example, peaks 2, 4 and
+            ' 8 become 0.25, 0.5 and 1. If every sweep gave 0, Double division yields NaN rather than
+            ' an exception.
+            For jj = 0 To numSweep - 1
+                Results(jj, 5) = Results(jj, 1) / maxICaL
+                Results(jj, 6) = Results(jj, 2) / maxCablk
+                Results(jj, 7) = Results(jj, 3) / maxFb
+                Results(jj, 8) = Results(jj, 4) / maxdCablkdt
+            Next
+            For jj = 0 To numSweep - 1
+                ' Test voltages below 51 mV are plotted with the normalized current negated, so they
+                ' point down on the −1 to 0.5 axis. The dCatot_blkdt curve is always negated.
+                If Results(jj, 0) < 51 Then
+                    graphTimeChange6.PlotPoint(Results(jj, 0), -Results(jj, 5), RedPen3)
+                Else
+                    graphTimeChange6.PlotPoint(Results(jj, 0), Results(jj, 5), RedPen3)
+                End If
+                graphTimeChange6.PlotPoint(Results(jj, 0), -Results(jj, 8), BluePen3)
+            Next
+        Finally
+            ButtonStart.Visible = True
+        End Try
     End Sub
     Private Sub PeakSearch()
         ' Peaks are searched only from 0.2 ms after onset to 5 ms before offset. With the default
@@ -506,6 +511,7 @@ Public Class Form_VmClampIV
         graphTimeChange6.Clear()
         graphGate8.Clear()
         graphGate9.Clear()
+        graphCa0013.Clear()
         Call DrawAxes()
     End Sub
     Private Sub ButtonEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnd.Click

@@ -129,81 +129,84 @@ Public Class Form_scaleI1I2
     '****************************************************************************
     Private Sub ButtonStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStart.Click
         ButtonStart.Visible = False
+        Try
 
-        Call ReadForm()
+            Call ReadForm()
 
-        IsRecord = False
-        If IsRecord Then
-            RecordTimeStart = 0.0
-            RecordDuration = MaxX1
-            RecordInterval = 1.0
-            Call RecordingCondition()
-        End If
+            IsRecord = False
+            If IsRecord Then
+                RecordTimeStart = 0.0
+                RecordDuration = MaxX1
+                RecordInterval = 1.0
+                Call RecordingCondition()
+            End If
 
-        ' Graphs are built only while numSweep is 0, i.e. on the first Start. numSweep is never
-        ' reset here, so later runs draw on the same axes, and a changed interval does not rescale
-        ' them.
-        If numSweep = 0.0 Then
-            Call DefineGraph()
-            Call Clear()
-            Call DrawAxes()
-        End If
+            ' Graphs are built only while numSweep is 0, i.e. on the first Start. numSweep is never
+            ' reset here, so later runs draw on the same axes, and a changed interval does not rescale
+            ' them.
+            If numSweep = 0.0 Then
+                Call DefineGraph()
+                Call Clear()
+                Call DrawAxes()
+            End If
 
-        HV.DefaultValues()
-        ' 0 freezes the SR and 1 lets it run.
-        If IsFreezeSR Then HV.freezeSR = 0.0 Else HV.freezeSR = 1.0
-        ' The maxima are reset per Start, not per sweep.
-        maxValue1 = 0.0#
-        maxValue2 = 0.0#
-        maxValue3 = 0.0#
-        ' Red vertical marker at the time the INaL slow gate freezes.
-        If IsFreezeSlowV Then graphVm1.PlotLine(Tfreeze, MinY1, Tfreeze, MaxY1, RedPen)
-        elapsedTime = 0.0#
-        Do
-            sweepTime = 0.0#
-            TtoPlot = 0.0#
-
+            HV.DefaultValues()
+            ' 0 freezes the SR and 1 lets it run.
+            If IsFreezeSR Then HV.freezeSR = 0.0 Else HV.freezeSR = 1.0
+            ' The maxima are reset per Start, not per sweep.
+            maxValue1 = 0.0#
+            maxValue2 = 0.0#
+            maxValue3 = 0.0#
+            ' Red vertical marker at the time the INaL slow gate freezes.
+            If IsFreezeSlowV Then graphVm1.PlotLine(Tfreeze, MinY1, Tfreeze, MaxY1, RedPen)
+            elapsedTime = 0.0#
             Do
-                ' DoEvents lets End, Reset and Erase clicks run mid-loop. Start is hidden at entry
-                ' so it cannot run a second time inside the loop.
-                My.Application.DoEvents()
-                Call fixSlowVariables()
-                ' Runs once per Start: Ca_SRup is set to the box value at the first step past 100
-                ' ms, then the flag is cleared. CDbl throws on non-numeric text.
-                If IsAddCaNa And elapsedTime >= 100.0 Then
-                    HV.Ca_SRup = CDbl(txtCaplus.Text)
-                    IsAddCaNa = False
-                End If
-                HV.ModelCell(sweepTime, dt)
+                sweepTime = 0.0#
+                TtoPlot = 0.0#
+
+                Do
+                    ' DoEvents lets End, Reset and Erase clicks run mid-loop. Start is hidden at entry
+                    ' so it cannot run a second time inside the loop.
+                    My.Application.DoEvents()
+                    Call fixSlowVariables()
+                    ' Runs once per Start: Ca_SRup is set to the box value at the first step past 100
+                    ' ms, then the flag is cleared. CDbl throws on non-numeric text.
+                    If IsAddCaNa And elapsedTime >= 100.0 Then
+                        HV.Ca_SRup = CDbl(txtCaplus.Text)
+                        IsAddCaNa = False
+                    End If
+                    HV.ModelCell(sweepTime, dt)
 
 
-                If HV.Fb > maxValue1 Then maxValue1 = HV.Fb
-                If HV.Cafree_blk > maxValue2 Then maxValue2 = HV.Cafree_blk
-                ' After 100 ms, each step with Vm inside (-78.1, -78) overwrites maxValue3 with
-                ' sweepTime minus 53 (the offset value), so the last such step wins. For example,
-                ' a final hit at 353.0 ms reports 300. If no step lands in the 0.1 mV window,
-                ' maxValue3 stays 0.
-                If sweepTime > 100.0 And HV.Vm < -78 And HV.Vm > -78.1 Then maxValue3 = sweepTime - 53.0
+                    If HV.Fb > maxValue1 Then maxValue1 = HV.Fb
+                    If HV.Cafree_blk > maxValue2 Then maxValue2 = HV.Cafree_blk
+                    ' After 100 ms, each step with Vm inside (-78.1, -78) overwrites maxValue3 with
+                    ' sweepTime minus 53 (the offset value), so the last such step wins. For example,
+                    ' a final hit at 353.0 ms reports 300. If no step lands in the 0.1 mV window,
+                    ' maxValue3 stays 0.
+                    If sweepTime > 100.0 And HV.Vm < -78 And HV.Vm > -78.1 Then maxValue3 = sweepTime - 53.0
 
-                ' maxTtoPlot is one dt, and TtoPlot must exceed it, so a point is drawn about
-                ' every third step. This keeps drawing cost down.
-                If (TtoPlot) > maxTtoPlot Then
-                    Call PlotResults()
-                    TtoPlot = 0.0#
-                Else
-                    TtoPlot = TtoPlot + dt
-                End If
-                If IsRecord Then Call WriteCSV()
-                sweepTime = sweepTime + dt
-                elapsedTime = elapsedTime + dt
-            Loop Until sweepTime >= HV.SInterval
-            Call WritetxtBox()
-            numSweep = numSweep + 1.0
-        Loop Until numSweep >= maxRepeat
+                    ' maxTtoPlot is one dt, and TtoPlot must exceed it, so a point is drawn about
+                    ' every third step. This keeps drawing cost down.
+                    If (TtoPlot) > maxTtoPlot Then
+                        Call PlotResults()
+                        TtoPlot = 0.0#
+                    Else
+                        TtoPlot = TtoPlot + dt
+                    End If
+                    If IsRecord Then Call WriteCSV()
+                    sweepTime = sweepTime + dt
+                    elapsedTime = elapsedTime + dt
+                Loop Until sweepTime >= HV.SInterval
+                Call WritetxtBox()
+                numSweep = numSweep + 1.0
+            Loop Until numSweep >= maxRepeat
 
-        If IsRecord Then sw1.Close()
+            If IsRecord Then sw1.Close()
 
-        ButtonStart.Visible = True
+        Finally
+            ButtonStart.Visible = True
+        End Try
     End Sub
     '***************************************************************************
     Private Sub fixSlowVariables()
@@ -238,7 +241,7 @@ Public Class Form_scaleI1I2
         End If
         If chkIK1.Checked Then HV.SSIK1kinetics = True Else HV.SSIK1kinetics = False
         Dim IKramp As Double = CDbl(txtIKr.Text)
-        HV.GIKr = HV.GIKr * IKramp
+        HV.scaleIKr = IKramp
 
         ' The x axis spans exactly one sweep. Implicit string-to-Double conversion throws on
         ' non-numeric text.
@@ -334,6 +337,8 @@ Public Class Form_scaleI1I2
     End Sub
 
     Private Sub cbErase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbErase.Click
+        ' Graphs exist only after the first Start.
+        If graphVm1 Is Nothing Then Exit Sub
         graphVm1.Clear()
         graphIm2.Clear()
         graphSRCa.Clear()

@@ -31,6 +31,7 @@ Public Class Graph2014
         Dim gx As Graphics = Graphics.FromHwnd(PB.Handle)
         ' The image keeps the size the PictureBox had at this point.
         picImg = New Bitmap(PB.ClientRectangle.Width, PB.ClientRectangle.Height, gx)
+        gx.Dispose()
         ' Interval takes whole milliseconds, so 1000 / 30 becomes 33. Every drawing call enables
         ' the timer, and its single tick repaints and disables it, so a burst of calls gives one
         ' repaint.
@@ -108,6 +109,10 @@ Public Class Graph2014
         XPos = GOriginX
         YPos = GOriginY + UnitY * (maxY - minY)
         g.DrawString(gTitle, myFont, SB, XPos, YPos - CInt(FontSize * 0.5))
+        ColorAxis.Dispose()
+        OriginPen.Dispose()
+        myFont.Dispose()
+        SB.Dispose()
         flushTimer.Enabled = True
     End Sub
 
@@ -211,9 +216,9 @@ Public Class Graph2014
         Dim YPos1 As Integer
 
         XPos = GOriginX + UnitX * (valueX - minX)
-        YPos = GOriginY + UnitY * (maxY - minY)
+        YPos = GOriginY + UnitY * (maxY1 - minY)
         XPos1 = GOriginX + UnitX * (valueX - minX)
-        YPos1 = GOriginY + UnitY * (minY - minY)
+        YPos1 = GOriginY + UnitY * (minY1 - minY)
         g.DrawLine(color, XPos, YPos, XPos1, YPos1)
         g.DrawEllipse(color, XPos, YPos, 3, 3)
         flushTimer.Enabled = True
@@ -229,8 +234,8 @@ Public Class Graph2014
         plotArea(valueX, currentsArray, colorsArray, False, 0)
     End Sub
     Public Sub plotArea(ByVal valueX As Double, ByVal currentsArray() As Double, ByVal colorsArray() As Pen, ByVal total As Boolean) 'plot positive value upwards and negative downwards (only one column)
-        ' False converts to 0, which makes percent mode sum the total itself.
-        plotArea(valueX, currentsArray, colorsArray, True, CDbl(total))
+        ' The flag turns percent mode on or off; a total of 0 makes percent mode sum the total itself.
+        plotArea(valueX, currentsArray, colorsArray, total, 0)
     End Sub
     Public Sub plotArea(ByVal valueX As Double, ByVal currentsArray() As Double, ByVal colorsArray() As Pen, ByVal percent As Boolean, ByVal total As Double) 'plot positive value upwards and negative downwards (only one column)
         Dim x As Double = GOriginX + UnitX * (valueX - minX)
@@ -304,17 +309,18 @@ Public Class Graph2014
 
         'Returns a pen colored based on its relative value to all gradient values (Red to Blue)
         Public Function Pen(ByVal gradientVariable As Double)
-            ' Because of ElseIf, a value that raises the maximum never lowers the minimum. The
-            ' minimum stays at 10^6 until a value below the current maximum arrives.
+            ' The range only widens. The first value after a calibration is both ends of it, so
+            ' it spans nothing and is drawn red.
             If gradientVariable >= maxGradient Then
                 maxGradient = gradientVariable
-            ElseIf gradientVariable < minGradient Then
+            End If
+            If gradientVariable < minGradient Then
                 minGradient = gradientVariable
             End If
             ' 0 gives pure blue and 255 pure red. With a range of 0 to 10, a value of 2.5 rounds
             ' 63.75 to 64, giving RGB(64, 0, 191).
             colorValue = Math.Round((gradientVariable - minGradient) / (maxGradient - minGradient) * 255)
-            If colorValue > 255 Then
+            If colorValue > 255 Or Double.IsNaN(colorValue) Then
                 colorValue = 255
             ElseIf colorValue < 0 Then
                 colorValue = 0

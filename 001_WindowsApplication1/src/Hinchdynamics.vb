@@ -150,49 +150,52 @@ Public Class Hinchdynamics
         ' Start stays hidden during the sweep because a second click through DoEvents would start
         ' a nested loop on the same HV.
         Me.ButtonStart.Visible = False
+        Try
 
-        ReadForm()
+            ReadForm()
 
-        ' DefineG is never changed here, so every Start rebuilds and clears all five graphs.
-        If (DefineG = True) Then
-            DefineGraph()
-            Clear()
-        End If
+            ' DefineG is never changed here, so every Start rebuilds and clears all five graphs.
+            If (DefineG = True) Then
+                DefineGraph()
+                Clear()
+            End If
 
-        ' DrawAxes reads HV.ItestOn and ItestOff for its marker lines, so it runs after HV is set
-        ' up here.
-        HV.DefaultValues()
+            ' DrawAxes reads HV.ItestOn and ItestOff for its marker lines, so it runs after HV is set
+            ' up here.
+            HV.DefaultValues()
 
-        DrawAxes()
+            DrawAxes()
 
-        sweepTime = 0
+            sweepTime = 0
 
-        ' Each pass runs one model step and plots it. With dt 0.001 and MaxX2 500 this is about
-        ' 500,000 passes. Adding 0.001 repeatedly collects rounding error, so the exact count can
-        ' differ by one.
-        Do While (sweepTime < MaxX2)
+            ' Each pass runs one model step and plots it. With dt 0.001 and MaxX2 500 this is about
+            ' 500,000 passes. Adding 0.001 repeatedly collects rounding error, so the exact count can
+            ' differ by one.
+            Do While (sweepTime < MaxX2)
 
-            ' DoEvents lets the Reset, Erase and End clicks run while this loop is active. Without
-            ' it the form would not respond until the sweep finishes.
-            My.Application.DoEvents()
+                ' DoEvents lets the Reset, Erase and End clicks run while this loop is active. Without
+                ' it the form would not respond until the sweep finishes.
+                My.Application.DoEvents()
 
-            HV.ModelCell(sweepTime, dt)
+                HV.ModelCell(sweepTime, dt)
 
-            ' These are weighted means of the rate constants. For example, Yoco 0.5 with k 2 and
-            ' Ycco 0.5 with k 4, others 0, gives (1 + 2) / 1 = 3. If all four states are 0, Double
-            ' division gives NaN, not an exception.
-            weightkoc = (HV.Yoco * HV.kYocoYocc + HV.Ycco * HV.kYccoYccc + HV.Ycoo * HV.kYcooYcoc + HV.Yooo * HV.kYoooYooc) _
-              / (HV.Yoco + HV.Ycco + HV.Ycoo + HV.Yooo)       'dissociation rate constant in absence of Ca2+
-            weightkco = (HV.Yocc * HV.kYoccYoco + HV.Yccc * HV.kYcccYcco + HV.Ycoc * HV.kYcocYcoo + HV.Yooc * HV.kYoocYooo) _
-              / (HV.Yocc + HV.Yccc + HV.Ycoc + HV.Yooc)     'dissociation rate constant in presence of Ca2+
+                ' These are weighted means of the rate constants. For example, Yoco 0.5 with k 2 and
+                ' Ycco 0.5 with k 4, others 0, gives (1 + 2) / 1 = 3. If all four states are 0, Double
+                ' division gives NaN, not an exception.
+                weightkoc = (HV.Yoco * HV.kYocoYocc + HV.Ycco * HV.kYccoYccc + HV.Ycoo * HV.kYcooYcoc + HV.Yooo * HV.kYoooYooc) _
+                  / (HV.Yoco + HV.Ycco + HV.Ycoo + HV.Yooo)       'dissociation rate constant in absence of Ca2+
+                weightkco = (HV.Yocc * HV.kYoccYoco + HV.Yccc * HV.kYcccYcco + HV.Ycoc * HV.kYcocYcoo + HV.Yooc * HV.kYoocYooo) _
+                  / (HV.Yocc + HV.Yccc + HV.Ycoc + HV.Yooc)     'dissociation rate constant in presence of Ca2+
 
-            PlotResults()
-            PlotStates()
-            sweepTime += dt
+                PlotResults()
+                PlotStates()
+                sweepTime += dt
 
-        Loop
+            Loop
 
-        Me.ButtonStart.Visible = True
+        Finally
+            Me.ButtonStart.Visible = True
+        End Try
 
     End Sub
     Sub ReadForm()
@@ -342,6 +345,8 @@ Public Class Hinchdynamics
 
     Private Sub cbErase_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cbErase.Click
 
+        ' Graphs exist only after the first Start.
+        If graphVmF Is Nothing Then Exit Sub
         Me.Clear()
 
 

@@ -40,9 +40,14 @@ Public Class ExperimentFormTests
     <Fact>
     Public Sub ScaleI1I2ShowsIsLSMAndAPD()
         Using form = Shown(Of Form_scaleI1I2)()
+            form.txtIKr.Text = "2"
             form.ButtonStart.PerformClick()
             Assert.InRange(CDbl(form.txtIs_LSM.Text), 0.01, 0.99)
             Assert.InRange(CDbl(form.txtCai.Text), 150, 500)
+            ' Each Start begins again from rest, so the same boxes give the same beat.
+            Dim firstAPD = form.txtCai.Text
+            form.ButtonStart.PerformClick()
+            Assert.Equal(firstAPD, form.txtCai.Text)
         End Using
     End Sub
 
@@ -77,12 +82,36 @@ Public Class ExperimentFormTests
     Public Sub VmClampIVStepsTheTestVoltageFromTheSettledState()
         InFreshFolder()
         Using form = Shown(Of Form_VmClampIV)()
+            form.cbFreezeSlowV.Checked = True
+            form.txtTfreeze.Text = "5"
             form.ButtonStart.PerformClick()
+            Dim cell = CType(Field(form, "HV"), HuVECII)
+            Assert.Equal(0, cell.fixzero_slowVariable)
+            Assert.Equal(0, cell.fixzero_INaLslowgate)
             ' From -50 mV by 10 mV while below 30 mV: -40 to 20.
             Assert.Equal(7, form.numSweep)
             Assert.Equal(2, IO.File.ReadAllLines("CsvHuVECVC.csv").Length)
             Assert.NotEqual(0, Pixels(form, "graphTimeChange6", Color.Red))
             Assert.True(form.ButtonStart.Visible)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub EraseBeforeStartAndABoxThatIsNotANumberLeaveTheFormReady()
+        InFreshFolder()
+        Dim boxes As New Collections.Generic.Dictionary(Of Form, String) From {
+            {Shown(Of Form_General)(), "txtStimulus"}, {Shown(Of Form_EADDAD)(), "txtStimulus"},
+            {Shown(Of Form_RyRtransient)(), "txtStimulus"}, {Shown(Of Hinchdynamics)(), "txtStimulus"},
+            {Shown(Of Form_APClamp)(), "txtVtest"}, {Shown(Of Form_scaleI1I2)(), "txtStimulus"},
+            {Shown(Of Form_VmClampIV)(), "txtStimulus"}}
+        For Each form In boxes.Keys
+            Using form
+                Dim button = CType(form.Controls.Find("ButtonStart", True)(0), Button)
+                CType(form.Controls.Find("cbErase", True)(0), Button).PerformClick()
+                form.Controls.Find(boxes(form), True)(0).Text = "x"
+                Assert.Throws(Of InvalidCastException)(Sub() button.PerformClick())
+                Assert.True(button.Visible, form.Name)
+            End Using
+        Next
     End Sub
 End Class
