@@ -9,10 +9,9 @@ Partial Public Class HuVECII
     Public Const Faraday As Double = 96.4867 ' Coulombs mmole-1
     Public Const tempK As Double = 310.0 ' temperature in kelvin
     ''' <summary>
-    ''' RT/F is in mV because Faraday is per mmole: 8.3143 x 310 / 96.4867 is about 26.71. It is
-    ''' a literal and does not follow tempK.
+    ''' RT/F is in mV because Faraday is per mmole: 8.3143 x 310 / 96.4867 is about 26.71.
     ''' </summary>
-    Public Const RTF As Double = 26.71283192398538 ' RT/F
+    Public Const RTF As Double = R * tempK / Faraday
     ''' <summary>
     ''' RT/2F is about 13.36 mV, used for Ca and for two-electron redox couples.
     ''' </summary>
@@ -27,9 +26,9 @@ Partial Public Class HuVECII
     ''' <summary>
     ''' Vol_sr is split into uptake and release sites: 386.4 + 257.6 = 644.
     ''' </summary>
-    Public Const Vol_sr As Double = 644.0000000000001
-    Public Const Vol_SRup As Double = 386.40000000000003
-    Public Const Vol_SRrl As Double = 257.6000000000001
+    Public Const Vol_sr As Double = 0.035 * Vol_cell
+    Public Const Vol_SRup As Double = 0.6 * Vol_sr
+    Public Const Vol_SRrl As Double = 0.4 * Vol_sr
 
     ''' <summary>
     ''' Rcm_mit sets Vol_mit = Vol_cyt / Rcm_mit. It is also a coefficient of the L-type closing
@@ -269,9 +268,9 @@ Partial Public Class HuVECII
     Public vCons, vCK, vAK, vglyc, vEFF As Double
 
     'Compartment volumes
-    Public Vol_blk As Double = 11960.0
-    Public Vol_iz As Double = 699.1999999999999
-    Public Vol_jnc As Double = 36.800000000000004
+    Public Vol_blk As Double = 0.65 * Vol_cell
+    Public Vol_iz As Double = 0.038 * Vol_cell
+    Public Vol_jnc As Double = 0.002 * Vol_cell
     ''' <summary>
     ''' Module field initializers run in declaration order, so Vol_cyt must follow the three
     ''' volumes it adds, and Vol_mit and Cm_mit must follow Vol_cyt. The sum is 36.8 + 699.2 +
@@ -394,8 +393,8 @@ Partial Public Class HuVECII
     ''' junctional buffers use them as well, and both compartments treat their buffers as at
     ''' equilibrium each step.
     ''' </summary>
-    Private KdL_iz As Double = 0.013000000000000001
-    Private KdH_iz As Double = 0.0003
+    Private KdL_iz As Double = koffL_iz / KonL_iz
+    Private KdH_iz As Double = KoffH_iz / KonH_iz
 
     'INa parameters
     Public LSMratio As Double = 0.1575
