@@ -31,15 +31,10 @@ Partial Public Class HuVECII
     Public Const Vol_SRrl As Double = 0.4 * Vol_sr
 
     ''' <summary>
-    ''' Rcm_mit sets Vol_mit = Vol_cyt / Rcm_mit. It is also a coefficient of the L-type closing
-    ''' rate in LCCVm.
+    ''' Rcm_mit sets Vol_mit = Vol_cyt / Rcm_mit.
     ''' </summary>
     Public Const Rcm_mit As Double = 4.35
 
-    ''' <summary>
-    ''' MembraneCurrent and FillDarray pass the literals 0.1 and 0.9 rather than these
-    ''' constants. A new split must therefore also be edited at those calls.
-    ''' </summary>
     Public Const Frc_iz As Double = 0.1
     Public Const Frc_blk As Double = 0.9
     ''' <summary>
@@ -47,11 +42,6 @@ Partial Public Class HuVECII
     ''' 0.1 bulk.
     ''' </summary>
     Public Const FrcCaL_jnc As Double = 0.75
-    ''' <summary>
-    ''' FrcCaL_iz also serves as a coefficient in the INa opening rate (INarate and both INa
-    ''' steady-state routines) and in the IK1 spermine rate. Changing it alters those currents
-    ''' too.
-    ''' </summary>
     Public Const FrcCaL_iz As Double = 0.15
     Public Const FrcCaL_blk As Double = 0.1
     Public Const FrcNCX_iz As Double = 0.1
@@ -115,10 +105,6 @@ Partial Public Class HuVECII
     Private Const BtotCaM As Double = 0.024
     Private Const KoffCaM As Double = 0.238
     Private Const KonCaM As Double = 34.0
-    ''' <summary>
-    ''' BtotTnCh also enters Km_RyR in RyRkineticsTA and the IK1 spermine rate, so it affects
-    ''' more than troponin buffering.
-    ''' </summary>
     Private Const BtotTnCh As Double = 0.12
     Private Const KoffTnChCa As Double = 0.000032
     Private Const KonTnChCa As Double = 2.37
@@ -804,7 +790,7 @@ Partial Public Class HuVECII
         ' This call also overwrites the module field fVmAct, which CaRU's LCCVm and LCCCa
         ' later read for the junctional channels.
         ICaL4stateGating(v, Cafree_blk, Yco_blk, Yoo_blk, Yoc_blk, dYco_blkdt, dYoo_blkdt, dYoc_blkdt)
-        ICaL4stateAmplitude(0.1, Yoo_blk, GHKCa_blk, GHKNa, GHKK, ICaLCa_blk, ICaLNa_blk, ICaLK_blk)
+        ICaL4stateAmplitude(FrcCaL_blk, Yoo_blk, GHKCa_blk, GHKNa, GHKK, ICaLCa_blk, ICaLNa_blk, ICaLK_blk)
 
         ' The junctional terms here come from the previous step, because CaRU computes them
         ' later in SRCadynamics. MembranePotential sums the current-step values.
@@ -814,8 +800,8 @@ Partial Public Class HuVECII
         ICaL_blk = ICaLCa_blk + ICaLNa_blk + ICaLK_blk
 
         '      Background channels 
-        ICabsub(0.1, GHKCa_iz, ICab_iz)
-        ICabsub(0.9, GHKCa_blk, ICab_blk)
+        ICabsub(Frc_iz, GHKCa_iz, ICab_iz)
+        ICabsub(Frc_blk, GHKCa_blk, ICab_blk)
         ICab = ICab_iz + ICab_blk
 
         '      IK1 
@@ -828,8 +814,8 @@ Partial Public Class HuVECII
 
         '      IKs 
         VgateIKs(v, Ov_IKs, dOv_IKsdt)
-        IKsKyotosub(Cafree_iz, 0.1, IKs_K_iz, IKs_Na_iz, Ov_IKs, C2IKs_iz, OcIKs_iz, dOcIKs_izdt, dC2IKs_izdt, pO_IKs_iz)
-        IKsKyotosub(Cafree_blk, 0.9, IKs_K_blk, IKs_Na_blk, Ov_IKs, C2IKs_blk, OcIKs_blk, dOcIKs_blkdt, dC2IKs_blkdt, pO_IKs_blk)
+        IKsKyotosub(Cafree_iz, Frc_iz, IKs_K_iz, IKs_Na_iz, Ov_IKs, C2IKs_iz, OcIKs_iz, dOcIKs_izdt, dC2IKs_izdt, pO_IKs_iz)
+        IKsKyotosub(Cafree_blk, Frc_blk, IKs_K_blk, IKs_Na_blk, Ov_IKs, C2IKs_blk, OcIKs_blk, dOcIKs_blkdt, dC2IKs_blkdt, pO_IKs_blk)
         IKs = IKs_K_iz + IKs_K_blk + IKs_Na_iz + IKs_Na_blk
         IKs_iz = IKs_K_iz + IKs_Na_iz
         IKs_blk = IKs_K_blk + IKs_Na_blk
@@ -847,8 +833,8 @@ Partial Public Class HuVECII
         IbNSC = IbNSC_K_cyt + IbNSC_Na_cyt
 
         '      ILCa
-        ILCasub(Cafree_iz, 0.1, ILCa_Na_iz, ILCa_K_iz, pO_LCa_iz)
-        ILCasub(Cafree_blk, 0.9, ILCa_Na_blk, ILCa_K_blk, pO_LCa_blk)
+        ILCasub(Cafree_iz, Frc_iz, ILCa_Na_iz, ILCa_K_iz, pO_LCa_iz)
+        ILCasub(Cafree_blk, Frc_blk, ILCa_Na_blk, ILCa_K_blk, pO_LCa_blk)
         ILCa = ILCa_Na_iz + ILCa_K_iz + ILCa_Na_blk + ILCa_K_blk
         ILCa_iz = ILCa_Na_iz + ILCa_K_iz
         ILCa_blk = ILCa_Na_blk + ILCa_K_blk
@@ -861,14 +847,14 @@ Partial Public Class HuVECII
         INaKsub(1.0, v, Nai, Ki, MgATP_cyt, MgADP_cyt, INaK, INaK_Na_cyt, INaK_K_cyt, dATP_NaK, P1_6_NaK, P7_NaK, P8_13_NaK, dP1_6_NaKdt, dP7_NaKdt, dP8_13_NaKdt)
 
         '      INCX 
-        INCXsub(0.1, v, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
-        INCXsub(0.9, v, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
+        INCXsub(FrcNCX_iz, v, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
+        INCXsub(FrcNCX_blk, v, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
 
         INCX = INCXNa_iz + INCXCa_iz + INCXNa_blk + INCXCa_blk
 
         '      IPMCA
-        IPMCAsub(0.1, Cafree_iz, IPMCA_Ca_iz, dATP_PMCA_iz)
-        IPMCAsub(0.9, Cafree_blk, IPMCA_Ca_blk, dATP_PMCA_blk)
+        IPMCAsub(Frc_iz, Cafree_iz, IPMCA_Ca_iz, dATP_PMCA_iz)
+        IPMCAsub(Frc_blk, Cafree_blk, IPMCA_Ca_blk, dATP_PMCA_blk)
         IPMCA = IPMCA_Ca_iz + IPMCA_Ca_blk
 
     End Sub
@@ -1221,7 +1207,7 @@ Partial Public Class HuVECII
     Private Sub INarate(ByVal v As Double)
 
         'Transition model
-        kC2O_INa = 1.0 / (0.0025 * Math.Exp(-v / 8.0) + FrcCaL_iz * Math.Exp(-v / 100.0))
+        kC2O_INa = 1.0 / (0.0025 * Math.Exp(-v / 8.0) + 0.15 * Math.Exp(-v / 100.0))
         kOC_INa = 1.0 / (30.0 * Math.Exp(v / 12.0) + 0.53 * Math.Exp(v / 50.0))
 
         kOI2_TM = 1.0 / (0.0433 * Math.Exp(-v / 27.0) + 0.34 * Math.Exp(-v / 2000.0))
@@ -1281,7 +1267,7 @@ Partial Public Class HuVECII
     Public Sub calculateSteadyStateINa(ByVal v As Double, ByVal pIs_TM As Double, ByVal pIs_LSM As Double)
 
         Dim aO, aI, aC, aSum, fC, kC2I1_LSM, kC2I2_TM As Double
-        Dim kCO_INa_TM As Double = 1.0 / (0.0025 * (Math.Exp(v / -8.0)) + FrcCaL_iz * (Math.Exp(v / -100.0)))
+        Dim kCO_INa_TM As Double = 1.0 / (0.0025 * (Math.Exp(v / -8.0)) + 0.15 * (Math.Exp(v / -100.0)))
         Dim kI1C_LSM, kI1O_LSM, kI2C_TM, kI2O_TM As Double
         Dim kOC_INa_TM As Double = 1.0 / (30.0 * (Math.Exp(v / 12.0)) + 0.53 * (Math.Exp(v / 50.0)))
         Dim kOI1_LSM As Double
@@ -1450,7 +1436,7 @@ Partial Public Class HuVECII
 
         ' Km falls as SR free Ca rises: 0.5 mM gives 152.55 - 60 = 92.55 uM. From about 1.271
         ' mM upward it would be <= 0, and the floor of 1 uM applies.
-        Km_RyR = 152.55 - BtotTnCh * Cafree_SRrl * 1000 ' mM -> microM
+        Km_RyR = 152.55 - 0.12 * Cafree_SRrl * 1000 ' mM -> microM
         If Km_RyR <= 0 Then Km_RyR = 1.0
 
         microMCaT = caT * 1000.0 ' uM
@@ -1531,7 +1517,7 @@ Partial Public Class HuVECII
     Public Sub LCCVm(ByVal v As Double, ByRef kco As Double, ByRef koc As Double)
 
         kco = fVmAct
-        koc = 1.0 / (Rcm_mit * (Math.Exp((v + VshiftLCC) / 15.0)) + 1.35 * (Math.Exp((v + VshiftLCC) / 100.0)))
+        koc = 1.0 / (4.35 * (Math.Exp((v + VshiftLCC) / 15.0)) + 1.35 * (Math.Exp((v + VshiftLCC) / 100.0)))
 
     End Sub
 
@@ -1763,8 +1749,8 @@ Partial Public Class HuVECII
         po_Mggate = Prob1 * Prob1 * Prob1
 
         ' spermine block rate constants
-        alphaSPM = 0.17 * Math.Exp(-0.07 * (v - EK + 1.6 * Mg_cyt)) / (1.0 + 0.01 * Math.Exp(BtotTnCh * (v - EK + 1.6 * Mg_cyt)))
-        betaSPM = 0.28 * Kp * Math.Exp(FrcCaL_iz * (v - EK + 1.6 * Mg_cyt)) / (1.0 + 0.01 * Math.Exp(0.13 * (v - EK + 1.6 * Mg_cyt)))
+        alphaSPM = 0.17 * Math.Exp(-0.07 * (v - EK + 1.6 * Mg_cyt)) / (1.0 + 0.01 * Math.Exp(0.12 * (v - EK + 1.6 * Mg_cyt)))
+        betaSPM = 0.28 * Kp * Math.Exp(0.15 * (v - EK + 1.6 * Mg_cyt)) / (1.0 + 0.01 * Math.Exp(0.13 * (v - EK + 1.6 * Mg_cyt)))
 
         dPbspmdt = betaSPM * po_Mggate * (1.0 - Pbspm) - alphaSPM * Pbspm
 
@@ -1986,22 +1972,20 @@ Partial Public Class HuVECII
         DA(1, 10) = ICaLK_iz
         DA(2, 10) = FrcCaL_iz * perK_ICaL * Yoo_iz * ATPfactor * dGHKK
         DA(4, 10) = ErevK
-        ' This 0.1, like the one in the bulk ICaL call of MembraneCurrent, is the literal
-        ' value of FrcCaL_blk. Editing the constant alone changes neither.
         DA(1, 11) = ICaLCa_blk
-        DA(2, 11) = 0.1 * PCaL * Yoo_blk * ATPfactor * dGHKCa_blk
+        DA(2, 11) = FrcCaL_blk * PCaL * Yoo_blk * ATPfactor * dGHKCa_blk
         DA(4, 11) = ErevCa_blk
         DA(1, 12) = ICaLNa_blk
-        DA(2, 12) = 0.1 * perNa_ICaL * Yoo_blk * ATPfactor * dGHKNa
+        DA(2, 12) = FrcCaL_blk * perNa_ICaL * Yoo_blk * ATPfactor * dGHKNa
         DA(4, 12) = ErevNa
         DA(1, 13) = ICaLK_blk
-        DA(2, 13) = 0.1 * perK_ICaL * Yoo_blk * ATPfactor * dGHKK
+        DA(2, 13) = FrcCaL_blk * perK_ICaL * Yoo_blk * ATPfactor * dGHKK
         DA(4, 13) = ErevK
         DA(1, 14) = ICab_iz
-        DA(2, 14) = 0.1 * PCab * dGHKCa_iz
+        DA(2, 14) = Frc_iz * PCab * dGHKCa_iz
         DA(4, 14) = ErevCa_iz
         DA(1, 15) = ICab_blk
-        DA(2, 15) = 0.9 * PCab * dGHKCa_blk
+        DA(2, 15) = Frc_blk * PCab * dGHKCa_blk
         DA(4, 15) = ErevCa_blk
         DA(1, 16) = IK1_K_cyt
         DA(2, 16) = GK1 * fK_IK1 * pO_IK1
@@ -2010,16 +1994,16 @@ Partial Public Class HuVECII
         DA(2, 17) = GIKr * 1 * pO_IKr
         DA(4, 17) = EK
         DA(1, 18) = IKs_K_iz
-        DA(2, 18) = 0.1 * PKs * pO_IKs_iz * dGHKK
+        DA(2, 18) = Frc_iz * PKs * pO_IKs_iz * dGHKK
         DA(4, 18) = ErevK
         DA(1, 19) = IKs_Na_iz
-        DA(2, 19) = 0.1 * perNa_IKs * pO_IKs_iz * dGHKNa
+        DA(2, 19) = Frc_iz * perNa_IKs * pO_IKs_iz * dGHKNa
         DA(4, 19) = ErevNa
         DA(1, 20) = IKs_K_blk
-        DA(2, 20) = 0.9 * PKs * pO_IKs_blk * dGHKK
+        DA(2, 20) = Frc_blk * PKs * pO_IKs_blk * dGHKK
         DA(4, 20) = ErevK
         DA(1, 21) = IKs_Na_blk
-        DA(2, 21) = 0.9 * perNa_IKs * pO_IKs_blk * dGHKNa
+        DA(2, 21) = Frc_blk * perNa_IKs * pO_IKs_blk * dGHKNa
         DA(4, 21) = ErevNa
 
         DA(1, 22) = IKpl_K_cyt
@@ -2050,16 +2034,16 @@ Partial Public Class HuVECII
         DA(2, 26) = PNa_IbNSC * dGHKNa
         DA(4, 26) = ErevNa
         DA(1, 27) = ILCa_Na_iz
-        DA(2, 27) = PNa_ILCa * 0.1 * pO_LCa_iz * dGHKNa
+        DA(2, 27) = PNa_ILCa * Frc_iz * pO_LCa_iz * dGHKNa
         DA(4, 27) = ErevNa
         DA(1, 28) = ILCa_K_iz
-        DA(2, 28) = perK_ILCa * 0.1 * pO_LCa_iz * dGHKK
+        DA(2, 28) = perK_ILCa * Frc_iz * pO_LCa_iz * dGHKK
         DA(4, 28) = ErevK
         DA(1, 29) = ILCa_Na_blk
-        DA(2, 29) = PNa_ILCa * 0.9 * pO_LCa_blk * dGHKNa
+        DA(2, 29) = PNa_ILCa * Frc_blk * pO_LCa_blk * dGHKNa
         DA(4, 29) = ErevNa
         DA(1, 30) = ILCa_K_blk
-        DA(2, 30) = perK_ILCa * 0.9 * pO_LCa_blk * dGHKK
+        DA(2, 30) = perK_ILCa * Frc_blk * pO_LCa_blk * dGHKK
         DA(4, 30) = ErevK
         DA(1, 31) = IKATPK_cyt
         DA(2, 31) = GK_IKTP * gamma_IKTP * pO_IKTP
@@ -2069,18 +2053,18 @@ Partial Public Class HuVECII
         ' INCXsub writes INCX_iz, INCXNa_iz, INCXCa_iz and the dE1/dI1/dI2 derivatives through
         ' its ByRef arguments. Row 1 is read first, and after the probes those fields hold
         ' their Vm - dV values. The bulk pair below works the same way.
-        INCXsub(0.1, Vm + dV, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
+        INCXsub(FrcNCX_iz, Vm + dV, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
         Dim INaKMinus, INaKPlus, INCXMinus As Double
         Dim INCXPlus As Double = INCX_iz
-        INCXsub(0.1, Vm - dV, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
+        INCXsub(FrcNCX_iz, Vm - dV, Nai, Cafree_iz, INCX_iz, INCXNa_iz, INCXCa_iz, E1NCX_iz, I1NCX_iz, I2NCX_iz, dE1NCX_izdt, dI1NCX_izdt, dI2NCX_izdt)
         INCXMinus = INCX_iz
         DA(2, 32) = (INCXPlus - INCXMinus) / (2.0 * dV)
         DA(4, 32) = Vm - DA(1, 32) / DA(2, 32)
 
         DA(1, 33) = INCX_blk
-        INCXsub(0.9, Vm + dV, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
+        INCXsub(FrcNCX_blk, Vm + dV, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
         INCXPlus = INCX_blk
-        INCXsub(0.9, Vm - dV, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
+        INCXsub(FrcNCX_blk, Vm - dV, Nai, Cafree_blk, INCX_blk, INCXNa_blk, INCXCa_blk, E1NCX_blk, I1NCX_blk, I2NCX_blk, dE1NCX_blkdt, dI1NCX_blkdt, dI2NCX_blkdt)
         INCXMinus = INCX_blk
         DA(2, 33) = (INCXPlus - INCXMinus) / (2.0 * dV)
         DA(4, 33) = Vm - DA(1, 33) / DA(2, 33)
@@ -2326,7 +2310,7 @@ Partial Public Class HuVECII
     Public Sub calculateINaSteadyState(ByVal v As Double, ByVal inactTM As Double, ByVal inactLSM As Double)
 
         Dim aO, aI, aC, aSum, fC, kC2I1_LSM, kC2I2_TM As Double
-        Dim kCO_INa_TM As Double = 1.0 / (0.0025 * (Math.Exp(v / -8.0)) + FrcCaL_iz * (Math.Exp(v / -100.0)))
+        Dim kCO_INa_TM As Double = 1.0 / (0.0025 * (Math.Exp(v / -8.0)) + 0.15 * (Math.Exp(v / -100.0)))
         Dim kI1C_LSM, kI1O_LSM, kI2C_TM, kI2O_TM As Double
         Dim kOC_INa_TM As Double = 1.0 / (30.0 * (Math.Exp(v / 12.0)) + 0.53 * (Math.Exp(v / 50.0)))
         Dim kOI1_LSM As Double
