@@ -226,9 +226,7 @@ Partial Public Class Form_EADDAD
                     End If
                     ' Fixed step of 0.001 ms, so a 1600 ms sweep takes 1.6 million steps.
                     dt = 0.001
-                    ' The extra parentheses pass a copy of sweepTime, so the integrator cannot change
-                    ' the loop clock even if it takes the argument ByRef.
-                    HV.ConvIntegration((sweepTime), dt)
+                    HV.ConvIntegration(sweepTime, dt)
                     If HV.Fb > maxValue1 Then
                         maxValue1 = HV.Fb
                     End If
@@ -356,8 +354,8 @@ Partial Public Class Form_EADDAD
 
     End Sub
     Private Sub WritetxtBox()
-        txtATPi.Text = Format((HV.ATPt_cyt), "#0.###")
-        txtINaLavl.Text = Format((1 - (HV.I2_LSM + HV.Is_LSM)), "0.####")
+        txtATPi.Text = Format(HV.ATPt_cyt, "#0.###")
+        txtINaLavl.Text = Format(1 - (HV.I2_LSM + HV.Is_LSM), "0.####")
     End Sub
 
     Private Sub cbReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbReset.Click

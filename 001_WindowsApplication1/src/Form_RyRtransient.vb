@@ -156,19 +156,15 @@ Public Class Form_RyRtransient
             graphCand2.PlotPoint(sweepTime, HV.Ca_ndL0 * 1000, BluePen2)
             graphCand2.PlotPoint(sweepTime, HV.Ca_nd0R * 1000, BlackPen2)
         End If
-        Dim pO As Double
-        pO = HV.Yooo + HV.Ycoo + HV.Ycco + HV.Yoco
-        graphpO3.PlotPoint(sweepTime, pO, RedPen2)
+        graphpO3.PlotPoint(sweepTime, HV.Yooo + HV.Ycoo + HV.Ycco + HV.Yoco, RedPen2)
         graphCasr4.PlotPoint(sweepTime, HV.Cafree_SRrl, BlackPen2)
         graphRate5.PlotPoint(sweepTime, weightkoc, BluePen2)
         graphRate5.PlotPoint(sweepTime, weightkco, RedPen2)
         graphRate5.PlotPoint(sweepTime, HV.fixedkco, GrayPen2)
         graphpO3.PlotPoint(sweepTime, HV.Yooo + HV.Yooc, ChocolatePen2)
-        Dim sumwkco As Double
         ' Share of the closed-to-open rate in the total. For example, 1/(1+3) = 0.25. It is drawn
         ' on the 0 to 1 pO axis.
-        sumwkco = weightkco / (weightkco + weightkoc)
-        graphpO3.PlotPoint(sweepTime, sumwkco, BluePen2)
+        graphpO3.PlotPoint(sweepTime, weightkco / (weightkco + weightkoc), BluePen2)
     End Sub
 
     Sub ReadForm()

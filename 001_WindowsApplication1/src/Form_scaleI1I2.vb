@@ -103,7 +103,7 @@ Public Class Form_scaleI1I2
     Public sweepTime As Double
     Public dt As Double = 0.02
     Dim TtoPlot As Double
-    Dim maxTtoPlot As Double = dt * 1
+    Dim maxTtoPlot As Double = dt
     Public numSweep As Double = 0.0
     Public maxRepeat As Double = 1.0
     Dim fileNo As Integer
@@ -188,7 +188,7 @@ Public Class Form_scaleI1I2
 
                     ' maxTtoPlot is one dt, and TtoPlot must exceed it, so a point is drawn about
                     ' every third step. This keeps drawing cost down.
-                    If (TtoPlot) > maxTtoPlot Then
+                    If TtoPlot > maxTtoPlot Then
                         Call PlotResults()
                         TtoPlot = 0.0#
                     Else
@@ -240,8 +240,7 @@ Public Class Form_scaleI1I2
             HV.BlinkS = False
         End If
         If chkIK1.Checked Then HV.SSIK1kinetics = True Else HV.SSIK1kinetics = False
-        Dim IKramp As Double = CDbl(txtIKr.Text)
-        HV.scaleIKr = IKramp
+        HV.scaleIKr = CDbl(txtIKr.Text)
 
         ' The x axis spans exactly one sweep. Implicit string-to-Double conversion throws on
         ' non-numeric text.

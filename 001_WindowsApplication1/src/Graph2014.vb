@@ -95,7 +95,7 @@ Public Class Graph2014
             XPos2 = GOriginX + UnitX * (maxX - minX)
             YPos2 = YPos
             g.DrawLine(ColorAxis, XPos, YPos, XPos2, YPos2)
-            Text = Format(CDbl(i), "##.######")
+            Text = Format(i, "##.######")
             g.DrawString(Text, myFont, SB, XPos - 3 * FontSize, YPos - CInt(FontSize * 0.5))
             i += IntervalY
         Loop While i <= maxY

@@ -91,7 +91,7 @@ Public Class Form1
     ''' PlotResultsA plots only once TtoPlot exceeds dt. Counting 0, then dt, then 2dt, that is one
     ''' point every third step.
     ''' </summary>
-    Private maxTtoPlot As Double = Model.dt * 1.0
+    Private maxTtoPlot As Double = Model.dt
     Public numSweep As Double
     Private fileNo As Integer 'output file number
     Private strData As String

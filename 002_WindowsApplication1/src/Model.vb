@@ -1002,19 +1002,16 @@ Partial Public Class HuVECII
         KmC = 0.0003
         KmSR = 0.0003
         Dim KmP As Double = 0.8
-        Dim KP As Double
         Dim KmSRP As Double = 0.8
         cT = 1.0
         KmC1 = 1.0
         KT = KmC * KmC1
         KPia = KmSR * KmC1
-        KP = KmP
-        Dim KSRP As Double = KmSRP
 
         C1 = 0.2 * Cai * Cai * ATPt_cyt / (KT * KPia * Vmaxc) / (Pifree_cyt / stoiATP_SERCA + (1.0 + Cai / KT + Cai * Cai / (KT * KPia)) * (1.0 + ATPt_cyt / Vmaxc))
         C2 = 0.1 * Pifree_cyt / stoiATP_SERCA / (Pifree_cyt / stoiATP_SERCA + (1.0 + Cai / KT + Cai * Cai / (KT * KPia)) * (1.0 + ATPt_cyt / Vmaxc))
-        C3 = 0.1 / (1.0 + CaSR / KP + CaSR * CaSR / (KP * KSRP)) / (1.0 + ADPt_cyt / Vmaxf)
-        C4 = 0.1 * CaSR * CaSR / (KP * KSRP) / (1.0 + CaSR / KP + CaSR * CaSR / (KP * KSRP)) / (1.0 + Vmaxf / ADPt_cyt)
+        C3 = 0.1 / (1.0 + CaSR / KmP + CaSR * CaSR / (KmP * KmSRP)) / (1.0 + ADPt_cyt / Vmaxf)
+        C4 = 0.1 * CaSR * CaSR / (KmP * KmSRP) / (1.0 + CaSR / KmP + CaSR * CaSR / (KmP * KmSRP)) / (1.0 + Vmaxf / ADPt_cyt)
 
         Dim ZEN As Double = ((C3 * C1) - (C4 * C2)) / (C1 + C2 + C3 + C4)
 
@@ -1579,14 +1576,9 @@ Partial Public Class HuVECII
         H = k4m_NaK * Math.Pow(sigKi, 2) / (Math.Pow(1.0 + sigNai, 3) + Math.Pow(1.0 + sigKi, 2) - 1.0)
 
         Dim M As Double = 1.0 - P1_6 - P7 - P8_13
-        Dim vNaK As Double
-        Dim dP1_6dtdt As Double = A * P1_6 - B * P7
-        Dim dP7dtdt As Double = C * P7 - D * P8_13
-        Dim dP8_13dtdt As Double = E * P8_13 - F * M
-        Dim dMdt As Double = G * M - H * P1_6
+        Dim vNaK As Double = C * P7 - D * P8_13
 
         '     INaK
-        vNaK = dP7dtdt
         INaK = frc * ampINaK * vNaK * fNaK
 
         ' Each cycle moves 3 Na out and 2 K in, giving one net charge, and uses one ATP: dNATP
@@ -1991,7 +1983,7 @@ Partial Public Class HuVECII
         DA(2, 16) = GK1 * fK_IK1 * pO_IK1
         DA(4, 16) = EK
         DA(1, 17) = IKr_K_cyt
-        DA(2, 17) = GIKr * 1 * pO_IKr
+        DA(2, 17) = GIKr * pO_IKr
         DA(4, 17) = EK
         DA(1, 18) = IKs_K_iz
         DA(2, 18) = Frc_iz * PKs * pO_IKs_iz * dGHKK
