@@ -141,8 +141,8 @@ Public Class Form_ICaLkinetics
         Loop Until HV.Vm >= MaxX2
         '------------------------------
         HV.KL = 0.0044  'mMol
-        ' value134085 divides both calcium-dependent rate terms below.
-        Dim value134085 As Double = 134.085
+        ' tauLp divides both calcium-dependent rate terms below.
+        Dim tauLp As Double = 134.085
         HV.gD_nd = 0.065
         HV.Cafree_jnc = 0.0001
         HV.Cafree_SRrl = 0.7
@@ -192,7 +192,7 @@ Public Class Form_ICaLkinetics
             kVmp = 1 / (3.734 * Math.Exp(-HV.Vm / 8.5) + (0.35 * Math.Exp(-HV.Vm / 3500)))
             ' The calcium-dependent rate scales with Ca_ndLR relative to KL and with the voltage
             ' rate kVmp.
-            Dim p As Double = HV.Ca_ndLR / HV.KL * kVmp / value134085  ' Ca induce,
+            Dim p As Double = HV.Ca_ndLR / HV.KL * kVmp / tauLp  ' Ca induce,
             graphLCCCaRate6.PlotPoint(HV.Vm, Math.Log10(p), RedPen)
 
             ' At Vm = 0: mEtan1 = 1.9/(15360+200) ≈ 1.22e-4 and mEtan2 = 1.9/(256000+640) ≈
@@ -226,7 +226,7 @@ Public Class Form_ICaLkinetics
             HV.Ca_ndLR = (HV.Cafree_jnc + HV.Cafree_SRrl * HV.JRyR / HV.gD_nd + expF * HV.Cao * HV.JLCC / HV.gD_nd * (HV.Vm / HV.RTF2) / (1 - expF)) / (1 + HV.JRyR / HV.gD_nd + HV.JLCC / HV.gD_nd * HV.Vm / HV.RTF2 / (1 - expF)) ' LCC JRyr-mM
 
             kVmp = 1 / (3.734 * Math.Exp(-HV.Vm / 8.5) + (0.35 * Math.Exp(-HV.Vm / 3500)))
-            Dim p As Double = HV.Ca_ndLR / HV.KL * kVmp / value134085 + HV.Ca_ndLR * pa / (fVm + 1) / HV.KL / value134085   ' Ca induce,
+            Dim p As Double = HV.Ca_ndLR / HV.KL * kVmp / tauLp + HV.Ca_ndLR * pa / (fVm + 1) / HV.KL / tauLp   ' Ca induce,
 
             mEtan1 = 1.9 / (15360 * Math.Exp(HV.Vm / 10) + 200 * Math.Exp(HV.Vm / 10000))
             mEtan2 = 1.9 / (256000 * Math.Exp(HV.Vm / -5) + 640 * Math.Exp(HV.Vm / -2000))

@@ -1722,7 +1722,7 @@ Partial Public Class HuVECII
     'Inward rectifier potassium current with Mg and spermine block
     Public Sub IK1sub(ByVal v As Double, ByVal EK As Double, Pbspm As Double, ByRef dPbspmdt As Double)
 
-        Dim Dum As Double = 0.9
+        Dim fracMode1 As Double = 0.9
         Dim Prob2, Prob1 As Double
         Dim Kp As Double = 5
 
@@ -1747,14 +1747,14 @@ Partial Public Class HuVECII
         dPbspmdt = betaSPM * po_Mggate * (1.0 - Pbspm) - alphaSPM * Pbspm
 
         ssPbspm = betaSPM * po_Mggate / (alphaSPM + betaSPM * po_Mggate)
-        pO_mode1 = Dum * (1.0 - Pbspm) * (po_Mggate + 2.0 / 3.0 * poMg1 + 1.0 / 3.0 * poMg2)
+        pO_mode1 = fracMode1 * (1.0 - Pbspm) * (po_Mggate + 2.0 / 3.0 * poMg1 + 1.0 / 3.0 * poMg2)
         ' Uses the instantaneous spermine block instead of Pbspm; Pbspm still integrates.
         If SSIK1kinetics = True Then
-            pO_mode1 = Dum * (1.0 - ssPbspm) * (po_Mggate + 2.0 / 3.0 * poMg1 + 1.0 / 3.0 * poMg2)
+            pO_mode1 = fracMode1 * (1.0 - ssPbspm) * (po_Mggate + 2.0 / 3.0 * poMg1 + 1.0 / 3.0 * poMg2)
         End If
 
-        ' The other 10% of channels (1 - Dum) follow this mode, with no Mg or spermine block.
-        pO_mode2 = (1.0 - Dum) / (1.0 + (Kp / (40.0 * Math.Exp(-(v - EK) / 9.1))))
+        ' The other 10% of channels (1 - fracMode1) follow this mode, with no Mg or spermine block.
+        pO_mode2 = (1.0 - fracMode1) / (1.0 + (Kp / (40.0 * Math.Exp(-(v - EK) / 9.1))))
 
         pO_IK1 = pO_mode1 + pO_mode2
 
